@@ -101,7 +101,7 @@ Partial Class CalculatorForm
         My.Computer.Clipboard.SetText(Text1.Text)
     End Sub
 
-    Private Sub Copyj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Copyj.Click
+    Private Sub Copyj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyAll.Click
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Text2.Text)
     End Sub
@@ -124,7 +124,7 @@ Partial Class CalculatorForm
                  "(5)" & History(4) & vbLf & "(6)" & History(5) & vbLf & "(7)" & History(6) & vbLf & "(8)" & History(7) & vbLf & "(9)" & History(8) & vbLf & "(10)" & History(9), MsgBoxStyle.Information)
     End Sub
 
-    Private Sub Viewj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Viewj.Click
+    Private Sub Viewj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewAll.Click
         ' The letters shown do not follow the field names: A=ScratchTextA, B=_lastInput,
         ' C=ScratchTextB, D=ScratchTextC, E=_memoryE, F=_formulaText.
         MsgBox("A=" & ScratchTextA & "    B=" & _lastInput & "    " & vbLf & vbLf & "C=" & ScratchTextB & "    D=" & ScratchTextC & "    " & vbLf & vbLf & "E=" & _memoryE & "    F=" & _formulaText & "    " & vbLf & vbLf & "Ans=" & Answer, MsgBoxStyle.Information)
@@ -140,11 +140,11 @@ Partial Class CalculatorForm
         AboutBox1.ShowDialog()
     End Sub
 
-    Private Sub TDwzh_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles TDwzh.Click
+    Private Sub TDwzh_Click(ByVal Sender As Object, ByVal e As System.EventArgs) Handles UnitConversionMenu.Click
         Dialog1.ShowDialog()
     End Sub
 
-    Private Sub TJsts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TJsts.Click
+    Private Sub TJsts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpressionMenu.Click
         Dialog2.ShowDialog()
     End Sub
 
@@ -152,7 +152,7 @@ Partial Class CalculatorForm
         Dialog3.ShowDialog()
     End Sub
 
-    Private Sub Tli_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tli.Click
+    Private Sub Tli_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HistoryMenu.Click
         Dialog4.ShowDialog()
     End Sub
 

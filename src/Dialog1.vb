@@ -24,17 +24,17 @@ Public Class Dialog1
     ''' </summary>
     Dim tong1 As Byte, tong2 As Byte
     ''' <summary>
-    ''' Pushes the converted value into jsq.Text2 and adds a history line, but only when a result
+    ''' Pushes the converted value into CalculatorForm.Text2 and adds a history line, but only when a result
     ''' exists and still matches the current input and units. The dialog closes with OK either way.
     ''' </summary>
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click '确定按钮
         ' A cross-family pair leaves TextBox2 empty, so that case sends nothing even though bian
         ' is False after it.
         If TextBox2.Text <> "" And bian = False Then
-            jsq.Text2.Text = TextBox2.Text
+            CalculatorForm.Text2.Text = TextBox2.Text
             ' The new entry is prepended, so the newest appears first, e.g. "单位换算：2千米 = 2000米"
             ' above the older text.
-            jsq.Text9.Text = "单位换算：" & TextBox1.Text & ComboBox1.Text & " = " & TextBox2.Text & ComboBox2.Text & vbCrLf & jsq.Text9.Text
+            CalculatorForm.Text9.Text = "单位换算：" & TextBox1.Text & ComboBox1.Text & " = " & TextBox2.Text & ComboBox2.Text & vbCrLf & CalculatorForm.Text9.Text
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -12,9 +12,9 @@ Public Class Dialog2
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If TextBox1.Text <> "" And bian = False Then
-            jsq.Text2.Text = TextBox1.Text
+            CalculatorForm.Text2.Text = TextBox1.Text
             ' Prepends, so the newest entry stays at the top of the history.
-            jsq.Text9.Text = "从 " & DateTimePicker1.Text & " 到 " & DateTimePicker2.Text & " 共间隔 " & TextBox1.Text & Label1.Text & vbCrLf & jsq.Text9.Text
+            CalculatorForm.Text9.Text = "从 " & DateTimePicker1.Text & " 到 " & DateTimePicker2.Text & " 共间隔 " & TextBox1.Text & Label1.Text & vbCrLf & CalculatorForm.Text9.Text
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -8,8 +8,8 @@ Public Class Dialog3
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' Only a result computed after the last edit of either input is passed on.
         If TextBox3.Text <> "" And bian = False Then
-            jsq.Text2.Text = TextBox3.Text
-            jsq.Text9.Text = "您的工资额为 " & TextBox2.Text & "元， 应交纳个人所得税 " & TextBox3.Text & "元" & vbCrLf & jsq.Text9.Text
+            CalculatorForm.Text2.Text = TextBox3.Text
+            CalculatorForm.Text9.Text = "您的工资额为 " & TextBox2.Text & "元， 应交纳个人所得税 " & TextBox3.Text & "元" & vbCrLf & CalculatorForm.Text9.Text
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -226,7 +226,7 @@ Public Class Dialog4
             GetYLDate = CStr(rq1)
             tYear = Year(rq1)
             tMonth = Month(rq1)
-            tDay = Day(rq1)
+            tDay = DateAndTime.Day(rq1)
             Exit Function
         End If
 ' Steps back one year while the date falls before that year's lunar new year. A January 1901 date
@@ -290,12 +290,12 @@ Loop1:
         ' New entries are prepended, so the newest conversion sits at the top of the history box.
         If TextBox1.Text <> "" And bian = False Then
             If yzy Then
-                jsq.Text9.Text = "阳历：" & YearComboBox.Text & "年" & CBMonth.Text & "月" & CBday.Text & "日，转换成阴历为：" & TextBox1.Text & vbCrLf & jsq.Text9.Text
+                CalculatorForm.Text9.Text = "阳历：" & YearComboBox.Text & "年" & CBMonth.Text & "月" & CBday.Text & "日，转换成阴历为：" & TextBox1.Text & vbCrLf & CalculatorForm.Text9.Text
             Else
                 If ChRun.Checked = True Then
-                    jsq.Text9.Text = "阴历：" & YearComboBox.Text & "年闰" & CBMonth.Text & "月" & CBday.Text & "日，转换成阳历为：" & TextBox1.Text & vbCrLf & jsq.Text9.Text
+                    CalculatorForm.Text9.Text = "阴历：" & YearComboBox.Text & "年闰" & CBMonth.Text & "月" & CBday.Text & "日，转换成阳历为：" & TextBox1.Text & vbCrLf & CalculatorForm.Text9.Text
                 Else
-                    jsq.Text9.Text = "阴历：" & YearComboBox.Text & "年" & CBMonth.Text & "月" & CBday.Text & "日，转换成阳历为：" & TextBox1.Text & vbCrLf & jsq.Text9.Text
+                    CalculatorForm.Text9.Text = "阴历：" & YearComboBox.Text & "年" & CBMonth.Text & "月" & CBday.Text & "日，转换成阳历为：" & TextBox1.Text & vbCrLf & CalculatorForm.Text9.Text
                 End If
             End If
         End If

@@ -21,9 +21,9 @@ Public Class Dialog5
     Dim shuoming As String '计算结果的说明
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        jsq.Text2.Text = TextBox8.Text '对主窗体赋值
+        CalculatorForm.Text2.Text = TextBox8.Text '对主窗体赋值
         ' The new summary is put above the earlier text, so the newest entry comes first.
-        jsq.Text9.Text = shuoming + vbNewLine + jsq.Text9.Text '对主窗体说明进行赋值
+        CalculatorForm.Text9.Text = shuoming + vbNewLine + CalculatorForm.Text9.Text '对主窗体说明进行赋值
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

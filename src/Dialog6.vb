@@ -100,25 +100,25 @@ lerr:
 
         ' RadioButton1 to RadioButton10 pair in order with TextBox2 to TextBox11.
         If RadioButton1.Checked = True Then
-            jsq.Text2.Text = TextBox2.Text
+            CalculatorForm.Text2.Text = TextBox2.Text
         ElseIf RadioButton2.Checked = True Then
-            jsq.Text2.Text = TextBox3.Text
+            CalculatorForm.Text2.Text = TextBox3.Text
         ElseIf RadioButton3.Checked = True Then
-            jsq.Text2.Text = TextBox4.Text
+            CalculatorForm.Text2.Text = TextBox4.Text
         ElseIf RadioButton4.Checked = True Then
-            jsq.Text2.Text = TextBox5.Text
+            CalculatorForm.Text2.Text = TextBox5.Text
         ElseIf RadioButton5.Checked = True Then
-            jsq.Text2.Text = TextBox6.Text
+            CalculatorForm.Text2.Text = TextBox6.Text
         ElseIf RadioButton6.Checked = True Then
-            jsq.Text2.Text = TextBox7.Text
+            CalculatorForm.Text2.Text = TextBox7.Text
         ElseIf RadioButton7.Checked = True Then
-            jsq.Text2.Text = TextBox8.Text
+            CalculatorForm.Text2.Text = TextBox8.Text
         ElseIf RadioButton8.Checked = True Then
-            jsq.Text2.Text = TextBox9.Text
+            CalculatorForm.Text2.Text = TextBox9.Text
         ElseIf RadioButton9.Checked = True Then
-            jsq.Text2.Text = TextBox10.Text
+            CalculatorForm.Text2.Text = TextBox10.Text
         ElseIf RadioButton10.Checked = True Then
-            jsq.Text2.Text = TextBox11.Text
+            CalculatorForm.Text2.Text = TextBox11.Text
         End If
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
