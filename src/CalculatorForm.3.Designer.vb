@@ -801,7 +801,7 @@ Partial Friend Class CalculatorForm
 		Me.Label8.Location = New System.Drawing.Point(4, 483)
 		Me.Label8.Name = "Label8"
 		Me.Label8.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Label8.Size = New System.Drawing.Size(520, 12)
+		Me.Label8.Size = New System.Drawing.Size(520, 16)
 		Me.Label8.TabIndex = 38
 		'
 		'Label6
