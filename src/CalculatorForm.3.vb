@@ -117,6 +117,10 @@ l:
                     Com_cheng_Ck()
                 Case Keys.D6 'chengfang
                     Com_chengfang_Ck()
+                Case Keys.D2 'pingfang
+                    Com_pingfang_Ck()
+                Case Keys.D3 'lifang
+                    Com_lifang_Ck()
                 Case Keys.Enter
                     Com_sum_Ck()
                 Case Keys.I 'asin
