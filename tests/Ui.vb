@@ -46,13 +46,18 @@ Public MustInherit Class FormTest
     ''' </summary>
     Protected Shared Function WhileModal(action As Action, answer As Action(Of Form)) As Boolean
         Dim closed, answered As Boolean
+        Dim failed As Exception = Nothing
         Dim timer As New Timer With {.Interval = 20}
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Modal AndAlso open.Visible Then
                                            timer.Stop()
                                            AddHandler open.FormClosing, Sub() closed = True
-                                           answer(open)
+                                           Try
+                                               answer(open)
+                                           Catch failure As Exception
+                                               failed = failure
+                                           End Try
                                            answered = closed
                                            If Not answered Then open.Close()
                                            Exit For
@@ -62,6 +67,7 @@ Public MustInherit Class FormTest
         timer.Start()
         action()
         timer.Dispose()
+        If failed IsNot Nothing Then Throw failed
         Return answered
     End Function
 
