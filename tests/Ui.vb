@@ -71,7 +71,10 @@ Public MustInherit Class FormTest
         Return answered
     End Function
 
-    ''' <summary>Runs action, closes the message box it shows and returns the box's text.</summary>
+    ''' <summary>
+    ''' Runs action, closes the message box it shows and returns the box's text, which Mono's
+    ''' message box keeps in msgbox_text.
+    ''' </summary>
     Protected Shared Function MessageOf(action As Action) As String
         Dim text As String = Nothing
         WhileModal(action, Sub(box)
