@@ -94,6 +94,13 @@ Partial Friend Class CalculatorForm
 l:
         MsgBox("运算错误！", MsgBoxStyle.Exclamation)
     End Sub
+    ''' <summary>
+    ''' Plain letters are the keys' shortcuts, so a menu mnemonic is taken only with Alt held, as
+    ''' on Windows; Mono's MenuStrip would otherwise take T, E or F without it.
+    ''' </summary>
+    Protected Overrides Function ProcessMnemonic(ByVal charCode As Char) As Boolean
+        Return (Control.ModifierKeys And Keys.Alt) = Keys.Alt AndAlso MyBase.ProcessMnemonic(charCode)
+    End Function
     Private Sub Check1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Check1.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         ' Modifier flags sit above the low 16 bits of KeyData, so this is 1 only for Shift alone.

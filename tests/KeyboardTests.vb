@@ -34,6 +34,17 @@ Public Class KeyboardTests
     End Sub
 
     <Fact>
+    Public Sub LettersReachTheKeysAndOpenNoMenuWithoutAlt()
+        For Each letter In {"e"c, "f"c, "t"c}
+            Type(Keys.Escape, CType(Asc(Char.ToUpper(letter)), Keys))
+            Dim typed = Message.Create(Form.Check1.Handle, &H102, New IntPtr(AscW(letter)), IntPtr.Zero)
+            Form.Check1.PreProcessMessage(typed)
+            Assert.False(Form.Tools.DropDown.Visible OrElse Form.edit.DropDown.Visible OrElse Form.file.DropDown.Visible)
+        Next
+        Assert.Equal("tan(", Form.Text1.Text)
+    End Sub
+
+    <Fact>
     Public Sub HoveringAKeyShowsItsNameAndShortcut()
         Raise(Form.Com_sin, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 1, 1, 0))
         Assert.Equal(" 正弦函数，快捷键为I，若计算双曲正弦请先选中↑", Form.Label8.Text)
