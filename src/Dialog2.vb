@@ -5,7 +5,7 @@ Public Class Dialog2
     ''' </summary>
     Dim datei As String
     ''' <summary>
-    ''' True while the shown result may not match the current dates; either picker's text change
+    ''' True while the shown result may not match the current dates; a change in either picker
     ''' sets it again, and OK copies only when it is False.
     ''' </summary>
     Dim bian As Boolean = True
@@ -57,11 +57,11 @@ Public Class Dialog2
         datei = "yyyy"
     End Sub
 
-    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged
+    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged, DateTimePicker1.ValueChanged
         bian = True
     End Sub
 
-    Private Sub DateTimePicker2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker2.TextChanged
+    Private Sub DateTimePicker2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker2.TextChanged, DateTimePicker2.ValueChanged
         bian = True
     End Sub
 End Class

@@ -33,6 +33,19 @@ Public Class DialogTests
     End Sub
 
     <Fact>
+    Public Sub DaysBetweenDatesAreNotWrittenOnceADateChanges()
+        Through(Of Dialog2)(Form.ExpressionMenu,
+                            Sub(d)
+                                d.DateTimePicker1.Value = #12/15/2026#
+                                d.DateTimePicker2.Value = #12/25/2026#
+                                d.Button1.PerformClick()
+                                d.DateTimePicker2.Value = #12/28/2026#
+                                d.OK_Button.PerformClick()
+                            End Sub)
+        Assert.Equal("", Form.Text9.Text)
+    End Sub
+
+    <Fact>
     Public Sub IncomeTax()
         Through(Of Dialog3)(Form.Tshui,
                             Sub(d)
