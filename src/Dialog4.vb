@@ -205,15 +205,12 @@ Public Class Dialog4
                 tDay0 = tDay0 + 29 + Val(Mid(DayCyc(tYear - 1900), i, 1))
             Next i
             ' A leap month follows the regular month of the same number. Asking for the leap one
-            ' therefore adds that regular month's length first and clears Run, so the next test
-            ' does not add the leap month a second time.
+            ' therefore adds that regular month's length first, and Run stays True.
             If Run And Convert.ToInt32(Mid(DayCyc(tYear - 1900), 14, 1), 16) > 0 And _
              Convert.ToInt32(Mid(DayCyc(tYear - 1900), 14, 1), 16) = tMonth Then
                 tDay0 = tDay0 + 29 + Val(Mid(DayCyc(tYear - 1900), tMonth, 1))
-                Run = False
-            End If
-            ' A leap month earlier than tMonth adds its own length, taken from character 13.
-            If Not (Run) And Convert.ToInt32(Mid(DayCyc(tYear - 1900), 14, 1), 16) > 0 And _
+                ' A leap month earlier than tMonth adds its own length, taken from character 13.
+            ElseIf Not (Run) And Convert.ToInt32(Mid(DayCyc(tYear - 1900), 14, 1), 16) > 0 And _
                 Convert.ToInt32(Mid(DayCyc(tYear - 1900), 14, 1), 16) < tMonth Then
                 tDay0 = tDay0 + 29 + Val(Mid(DayCyc(tYear - 1900), 13, 1))
             Else

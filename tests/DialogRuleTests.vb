@@ -88,14 +88,18 @@ Public Class DialogRuleTests
             d.CBMonth.Text = "4" : d.CBday.Text = "20"
             d.Button1.PerformClick()
             Assert.Equal("癸卯（兔）年三月初一", d.TextBox1.Text)
-            d.CBMonth.Text = "2" : d.CBday.Text = "1" : d.ChRun.Checked = True
-            d.Button2.PerformClick()
-            Assert.Equal("2023年3月22日", d.TextBox1.Text)
             d.CBMonth.Text = "2" : d.CBday.Text = "1" : d.ChRun.Checked = False
             d.Button2.PerformClick()
             Assert.Equal("2023年2月20日", d.TextBox1.Text)
+            d.CBMonth.Text = "5" : d.ChRun.Checked = True
+            d.Button2.PerformClick()
+            Assert.False(d.ChRun.Checked)
+            d.CBMonth.Text = "2" : d.ChRun.Checked = True
+            d.Button2.PerformClick()
+            Assert.Equal("2023年3月22日", d.TextBox1.Text)
+            Assert.True(d.ChRun.Checked)
             d.OK_Button.PerformClick()
-            Assert.StartsWith("阴历：2023年2月1日，转换成阳历为：2023年2月20日", Form.Text9.Text)
+            Assert.StartsWith("阴历：2023年闰2月1日，转换成阳历为：2023年3月22日", Form.Text9.Text)
         End Using
         Using d As New Dialog4
             d.Show()
