@@ -81,7 +81,7 @@ Public Class Dialog6
 
         For j = 0 To ni
             '平均差
-            che = num(j) - jun + che
+            che = Math.Abs(num(j) - jun) + che
             '标准差
             cfhe = (num(j) - jun) ^ 2 + cfhe
         Next j

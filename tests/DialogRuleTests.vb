@@ -140,7 +140,7 @@ Public Class DialogRuleTests
                 d.Buttonjia.PerformClick()
             Next
             Dim boxes = {d.TextBox2, d.TextBox3, d.TextBox4, d.TextBox5, d.TextBox6, d.TextBox7, d.TextBox8, d.TextBox9, d.TextBox10, d.TextBox11}
-            Assert.Equal({"6", "20", "3", "10", CStr(2 / 0.75), CStr(Math.Sqrt(8)), "0", "1", "4", "2"}, boxes.Select(Function(b) b.Text))
+            Assert.Equal({"6", "20", "3", "10", CStr(2 / 0.75), CStr(Math.Sqrt(8)), "1", "1", "4", "2"}, boxes.Select(Function(b) b.Text))
             d.Buttonshan.PerformClick()
             Assert.Equal(2, d.ListBox1.Items.Count)
             d.ListBox1.SelectedIndex = 0
