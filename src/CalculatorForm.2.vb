@@ -22,7 +22,9 @@ Partial Friend Class CalculatorForm
             Case "sin"
                 If Option1.Checked Then
                     ' In degree mode, folds the angle into 0..360 before converting to radians, so
-                    ' 370 becomes 10 and -30 becomes 330.
+                    ' 370 becomes 10 and -30 becomes 330. Mod takes off the whole turns first, so a
+                    ' huge angle such as 1E+20 folds at once.
+                    t = t Mod 360
                     While t > 360
                         t = t - 360
                     End While
@@ -38,6 +40,7 @@ Partial Friend Class CalculatorForm
                 If Math.Abs(t - 1) < 0.000000001 Then t = 1
             Case "cos"
                 If Option1.Checked Then
+                    t = t Mod 360
                     While t > 360
                         t = t - 360
                     End While
@@ -54,6 +57,7 @@ Partial Friend Class CalculatorForm
                     ' Tangent repeats every 180 degrees, so the angle is folded into -90..90, for
                     ' example 135 becomes -45. At exactly ±90 only a warning is shown and t is
                     ' left unchanged.
+                    t = t Mod 180
                     While t > 90
                         t = t - 180
                     End While

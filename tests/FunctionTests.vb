@@ -44,6 +44,11 @@ Public Class FunctionTests
         Assert.Equal("0.5", Result(Form.Com_sin, Form.DigitThreeButton, Form.Digit9Button, Form.DigitZeroButton))
         Assert.Equal("0.5", Result(Form.Com_sin, Form.DigitThreeButton, Form.DigitThreeButton, Form.DigitZeroButton, Form.Com_zhengfu))
         Assert.Equal("-1", Result(Form.Com_tan, Form.Digit1Button, Form.DigitThreeButton, Form.Digit5Button))
+        ' 1E+20 degrees is 280 degrees past whole turns, and 100 degrees past half turns.
+        Dim huge = {Form.Digit1Button, Form.PictureSecond, Form.Digit2Button, Form.DigitZeroButton}
+        Assert.Equal(Result(Form.Com_sin, Form.Digit2Button, Form.Digit8Button, Form.DigitZeroButton), Result({Form.Com_sin}.Concat(huge).ToArray()))
+        Assert.Equal(Result(Form.Com_cos, Form.Digit2Button, Form.Digit8Button, Form.DigitZeroButton), Result({Form.Com_cos}.Concat(huge).ToArray()))
+        Assert.Equal(Result(Form.Com_tan, Form.Digit1Button, Form.DigitZeroButton, Form.DigitZeroButton), Result({Form.Com_tan}.Concat(huge).ToArray()))
         Form.Option2.Checked = True
         Assert.Equal("1", Result(Form.Com_sin, Form.PiButton, Form.DivideButton, Form.Digit2Button))
         Assert.Equal(Math.Atan(1), CDbl(Result(Form.Com_atan, Form.Digit1Button)), 12)
