@@ -93,6 +93,8 @@ Partial Friend Class CalculatorForm
 				Textcl = 20
 				zhengfu = True
 				dengyu = True '可以等于标记等于真
+				_exponentEntered = False
+				_exponentText = ""
 			End If
 		ElseIf Option4.Checked Then
 			Text2.Text = Text2.Text & "A"

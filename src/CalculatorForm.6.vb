@@ -194,10 +194,10 @@ Partial Class CalculatorForm
                 End If
                 zhengfu = True
                 ' After an operator the display is due to be replaced, so the point starts a fresh
-                ' "0." instead of extending the old value.
+                ' "0." instead of extending the old value. A point already shown is not doubled.
                 If clear = True Then
                     Text2.Text = "0."
-                ElseIf Text2.Text - Math.Truncate(CDbl(Text2.Text)) = 0 And _exponentEntered = False Then
+                ElseIf Text2.Text - Math.Truncate(CDbl(Text2.Text)) = 0 And _exponentEntered = False And InStr(Text2.Text, ".") = 0 Then
                     Text2.Text = Text2.Text + "."
                 End If
                 clear = False

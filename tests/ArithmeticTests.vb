@@ -46,6 +46,8 @@ Public Class ArithmeticTests
         Press(Form.Digit1Button, Form.Com_dian, Form.Digit5Button, Form.Com_zhengfu, Form.AddButton, Form.Digit1Button, Form.Comdeng)
         Assert.Equal("(-1.5)+1", Form.Text1.Text)
         Assert.Equal("-0.5", Form.Text2.Text)
+        Press(Form.Com_dian, Form.Com_dian, Form.Digit5Button)
+        Assert.Equal("0.5", Form.Text2.Text)
     End Sub
 
     <Fact>
