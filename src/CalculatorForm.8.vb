@@ -26,6 +26,7 @@ Partial Friend Class CalculatorForm
 		Textcl = 0
 		NumberBase = 0
 		HasHistory = False
+		Dim expression As String = Text1.Text
 		' Both range ends are rounded to whole numbers and written back. Every later comparison,
 		' the loop count and the log label use these rounded values, and Val turns non-numeric
 		' text into 0.
@@ -41,13 +42,12 @@ Partial Friend Class CalculatorForm
 		Else
 			result = 1
 		End If
-		x = Text7.Text
-		Dim expression As String = Text1.Text
 		' Both ends must lie within ±999, so a run covers at most 1999 terms. Outside that range
 		' the sub returns with no message and no output.
 		If System.Math.Abs(CDbl(Text7.Text)) > 999 Or System.Math.Abs(CDbl(Text8.Text)) > 999 Then
 			Exit Sub
 		End If
+		x = Text7.Text
 		If Check2.Checked = False Then
 			' Runs |end − start| + 1 times, whichever way the range points. For example, 3→1
 			' evaluates x = 3, 2, 1.

@@ -350,8 +350,8 @@ er_:
 				NumberBase = Text2.Text
 				y = Text2.Text & "(十进制)"
 			End If
-			' j is an Integer, so only values below 2^30 are converted here. Larger values leave
-			' Text2 as it was.
+			' j is an Integer, so only values below 2^30 are converted here. Larger values raise
+			' an overflow, which is reported like the other conversions' errors.
 			If NumberBase < 2 ^ 30 Then
 				j = Math.Round(NumberBase)
 				Text2.Text = ""
@@ -362,6 +362,8 @@ er_:
 					j = j \ 2
 					Text2.Text = e2 & Text2.Text
 				Loop 
+			Else
+				Err.Raise(6)
 			End If
 			_baseIndex = 7
 			' Zero never enters the loop and leaves an empty string, so "0" is shown instead.

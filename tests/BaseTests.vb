@@ -7,6 +7,12 @@ Public Class BaseTests
         Form.Option4.Checked = True
         Assert.Equal("FF", Form.Text2.Text)
         Assert.StartsWith("255(十进制) = FF(十六进制)", Form.Text9.Text)
+        Form.Option5.Checked = True
+        Press(Form.Img_Ce, Form.Digit1Button, Form.DigitZeroButton, Form.Digit7Button, Form.DigitThreeButton, Form.Digit7Button,
+              Form.Digit4Button, Form.Digit1Button, Form.Digit8Button, Form.Digit2Button, Form.Digit4Button)
+        Assert.Equal("二进制转换错误！", MessageOf(Sub() Form.Option7.Checked = True))
+        Form.Option4.Checked = True
+        Assert.StartsWith("1073741824(十进制) = 40000000(十六进制)", Form.Text9.Text)
     End Sub
 
     <Fact>

@@ -40,5 +40,12 @@ Public Class SumTests
         Assert.Equal("无效字符#", MessageOf(Sub() Press(Form.Com_sum)))
         Assert.Equal("2#x", Form.Text1.Text)
         Assert.Equal("", Form.Text9.Text)
+        Over("x*2", 0, 1)
+        Form.Text7.Text = "5e4"
+        Assert.False(WhileModal(Sub() Press(Form.Com_sum), Sub(box) box.Close()))
+        Assert.Equal("x*2", Form.Text1.Text)
+        Form.Text7.Text = "9e9"
+        Assert.Equal("求和错误！", MessageOf(Sub() Press(Form.Com_sum)))
+        Assert.Equal("x*2", Form.Text1.Text)
     End Sub
 End Class
