@@ -5,8 +5,8 @@ Public Class Dialog2
     ''' </summary>
     Dim datei As String
     ''' <summary>
-    ''' True while the shown result may not match the current dates; a change in either picker
-    ''' sets it again, and OK copies only when it is False.
+    ''' True while the shown result may not match the current dates and unit; a change in either
+    ''' picker or of the unit (Label1) sets it again, and OK copies only when it is False.
     ''' </summary>
     Dim bian As Boolean = True
 
@@ -57,7 +57,7 @@ Public Class Dialog2
         datei = "yyyy"
     End Sub
 
-    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged, DateTimePicker1.ValueChanged
+    Private Sub DateTimePicker1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged, DateTimePicker1.ValueChanged, Label1.TextChanged
         bian = True
     End Sub
 

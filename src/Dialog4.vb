@@ -244,9 +244,9 @@ Loop1:
 
             ilDay = ilDay + 1
             ' And binds tighter than Or here. A month ends when ilDay reaches 30 + flag, that is
-            ' day 30 of a 29-day month or day 31 of a 30-day month. The leap month's end uses
-            ' character 13.
-            If ilDay = 30 + Mid(DayCyc(YY - 1900), ilMonth, 1) Or _
+            ' day 30 of a 29-day month or day 31 of a 30-day month. A regular month uses its own
+            ' flag, and the leap month only character 13.
+            If Not isRun And ilDay = 30 + Mid(DayCyc(YY - 1900), ilMonth, 1) Or _
               isRun And ilDay = 30 + Mid(DayCyc(YY - 1900), 13, 1) Then
                 ' At the end of the regular month that carries the leap number, the month number
                 ' stays the same and isRun marks the following days as the leap month.
@@ -311,6 +311,7 @@ Loop1:
         ' mainly when a value does not fit in Short.
         ty = Val(YearComboBox.Text) : tm = Val(CBMonth.Text) : td = Val(CBday.Text)
         mmdd = GetYLDate(ty, tm, td, yl, ys, False, False)
+        If mmdd = "" Then TextBox1.Text = "" : Exit Sub
         TextBox1.Text = yl & "（" & ys & "）年" & mmdd
         bian = False : yzy = True
         Exit Sub

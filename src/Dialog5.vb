@@ -21,9 +21,11 @@ Public Class Dialog5
     Dim shuoming As String '计算结果的说明
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        CalculatorForm.Text2.Text = TextBox8.Text '对主窗体赋值
-        ' The new summary is put above the earlier text, so the newest entry comes first.
-        CalculatorForm.Text9.Text = shuoming + vbNewLine + CalculatorForm.Text9.Text '对主窗体说明进行赋值
+        If bian = False Then
+            CalculatorForm.Text2.Text = TextBox8.Text '对主窗体赋值
+            ' The new summary is put above the earlier text, so the newest entry comes first.
+            CalculatorForm.Text9.Text = shuoming + vbNewLine + CalculatorForm.Text9.Text '对主窗体说明进行赋值
+        End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -228,7 +230,7 @@ Public Class Dialog5
                     TextBox1.Text = "1.242"
                     TextBox7.Text = Math.Round(TextBox2.Text * lilvdb * 0.6 * tian / 36000, 2)
                 Else
-                    TextBox1.Text = "1.53"
+                    TextBox1.Text = "1.35"
                     TextBox7.Text = Math.Round(TextBox2.Text * lilvd1 * 0.6 * tian / 36000, 2)
                 End If
                 TextBox6.Text = Math.Round(TextBox7.Text * 0.2, 2)
@@ -284,7 +286,7 @@ Public Class Dialog5
                     TextBox6.Text = 0
                     TextBox9.Text = Math.Round(TextBox2.Text * lilvh * tian / 36000 * 0.8, 2)
                 Else
-                    TextBox7.Text = Math.Round(TextBox2.Text * lilvh * (tian - cunqi * 30) / 36000 * 0.8, 2)
+                    TextBox7.Text = Math.Round(TextBox2.Text * lilvh * (tian - cunqi * 30) / 36000, 2)
                     TextBox6.Text = Math.Round(TextBox7.Text * 0.2, 2)
                     ' Net payout times the number of periods (cunqi / period), plus the net
                     ' overdue interest.

@@ -19,9 +19,11 @@ Public Class Dialog6
     Private Sub tongji()
         On Error GoTo lerr
 
-        ' Fields outlive each call, so every total is reset before summing again; ji starts at 1
-        ' because it is a product.
+        ' Fields outlive each call, so every total is reset before summing again, max and min too
+        ' for an empty list; ji starts at 1 because it is a product.
         he = 0
+        max = 0
+        min = 0
         dhe = 0
         phe = 0
         che = 0
@@ -170,6 +172,7 @@ lerr:
 
     Private Sub Buttonclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonclear.Click
         ListBox1.Items.Clear()
+        tongji()
     End Sub
 
 End Class

@@ -55,6 +55,9 @@ Public Class DialogRuleTests
                 counts.Add(d.TextBox1.Text & d.Label1.Text)
             Next
             Assert.Equal({"1天", "0周", "1月", "1季度", "1年"}, counts)
+            d.RBday.Checked = True
+            d.OK_Button.PerformClick()
+            Assert.Equal("", Form.Text9.Text)
         End Using
         Using d As New Dialog2
             d.Show()
@@ -103,9 +106,12 @@ Public Class DialogRuleTests
         End Using
         Using d As New Dialog4
             d.Show()
+            d.YearComboBox.Text = "2017" : d.CBMonth.Text = "8" : d.CBday.Text = "21"
+            d.Button1.PerformClick()
+            Assert.Equal("丁酉（鸡）年闰六月三十", d.TextBox1.Text)
             d.YearComboBox.Text = "1800" : d.CBMonth.Text = "1" : d.CBday.Text = "1"
             d.Button1.PerformClick()
-            Assert.Equal("（）年", d.TextBox1.Text)
+            Assert.Equal("", d.TextBox1.Text)
         End Using
     End Sub
 
@@ -124,6 +130,9 @@ Public Class DialogRuleTests
                 totals.Add(d.TextBox9.Text & "/" & d.TextBox8.Text)
             Next
             Assert.Equal({"57.6/10057.6", "108/10108", "180/10180", "88.92/12088.92", "136.8/10136.8"}, totals)
+            d.DateTimePicker2.Value = #3/1/2025#
+            d.Button1.PerformClick()
+            Assert.Equal("12/146.4", d.TextBox7.Text & "/" & d.TextBox9.Text)
             d.TextBox3.Text = "5"
             d.TextBox9.Text = ""
             d.Button1.PerformClick()
@@ -146,6 +155,8 @@ Public Class DialogRuleTests
             d.ListBox1.SelectedIndex = 0
             d.Buttonshan.PerformClick()
             Assert.Equal({"4", "16", "4", "16", "4", "4", "0", "0", "4", "4"}, boxes.Select(Function(b) b.Text))
+            d.Buttonclear.PerformClick()
+            Assert.Equal({"0", "0", "0", "0"}, {d.TextBox2.Text, d.TextBox3.Text, d.TextBox10.Text, d.TextBox11.Text})
         End Using
     End Sub
 End Class
