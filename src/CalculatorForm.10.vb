@@ -11,8 +11,8 @@ Partial Class CalculatorForm
 
     ''' <summary>
     ''' Each MouseUp puts back the hover image of that key's own family. Most keys use kuang,
-    ''' PcButton uses CalcKeyImage, Com_sum and LessThanButton use SumKeyImage, and Comdeng uses
-    ''' KeyImage. A changed key size needs the matching image here.
+    ''' PcButton uses CalcKeyImage, Com_sum and FractionToDecimalButton use SumKeyImage, and
+    ''' Comdeng uses KeyImage. A changed key size needs the matching image here.
     ''' </summary>
     Private Sub Com_jiecheng_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_jiecheng.MouseUp
         Com_jiecheng.Image = My.Resources.kuang
@@ -78,8 +78,8 @@ Partial Class CalculatorForm
         Com_undo.Image = My.Resources.kuang
     End Sub
 
-    Private Sub Com_xiao_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LessThanButton.MouseUp
-        LessThanButton.Image = My.Resources.SumKeyImage
+    Private Sub Com_xiao_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FractionToDecimalButton.MouseUp
+        FractionToDecimalButton.Image = My.Resources.SumKeyImage
     End Sub
 
     Private Sub Com_zhengfu_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_zhengfu.MouseUp
@@ -125,9 +125,7 @@ Partial Class CalculatorForm
     End Sub
 
     Private Sub Viewj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewAll.Click
-        ' The letters shown do not follow the field names: A=ScratchTextA, B=_lastInput,
-        ' C=ScratchTextB, D=ScratchTextC, E=_memoryE, F=_formulaText.
-        MsgBox("A=" & ScratchTextA & "    B=" & _lastInput & "    " & vbLf & vbLf & "C=" & ScratchTextB & "    D=" & ScratchTextC & "    " & vbLf & vbLf & "E=" & _memoryE & "    F=" & _formulaText & "    " & vbLf & vbLf & "Ans=" & Answer, MsgBoxStyle.Information)
+        MsgBox("A=" & _memoryA & "    B=" & _memoryB & "    " & vbLf & vbLf & "C=" & _memoryC & "    D=" & _memoryD & "    " & vbLf & vbLf & "E=" & _memoryE & "    F=" & _memoryF & "    " & vbLf & vbLf & "Ans=" & Answer, MsgBoxStyle.Information)
     End Sub
 
     Private Sub Text9_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Text9.MouseMove
@@ -144,7 +142,7 @@ Partial Class CalculatorForm
         Dialog1.ShowDialog()
     End Sub
 
-    Private Sub TJsts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExpressionMenu.Click
+    Private Sub TJsts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DaysBetweenMenu.Click
         Dialog2.ShowDialog()
     End Sub
 
@@ -152,7 +150,7 @@ Partial Class CalculatorForm
         Dialog3.ShowDialog()
     End Sub
 
-    Private Sub Tli_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HistoryMenu.Click
+    Private Sub Tli_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CalendarMenu.Click
         Dialog4.ShowDialog()
     End Sub
 
@@ -200,21 +198,21 @@ Partial Class CalculatorForm
     ''' The action runs on MouseDown, not Click, so the key works while the pressed image kuang2 is
     ''' showing.
     ''' </summary>
-    Private Sub com_ej_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureSecond.MouseDown
-        PictureSecond.Image = My.Resources.kuang2
+    Private Sub com_ej_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ScientificExponentButton.MouseDown
+        ScientificExponentButton.Image = My.Resources.kuang2
         ApplyScientificExponent()
     End Sub
-    Private Sub com_ej_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureSecond.MouseLeave
+    Private Sub com_ej_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScientificExponentButton.MouseLeave
         ' NullImage removes the hover frame once the pointer leaves the key.
-        PictureSecond.Image = My.Resources.NullImage
+        ScientificExponentButton.Image = My.Resources.NullImage
     End Sub
-    Private Sub com_ej_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureSecond.MouseMove
+    Private Sub com_ej_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ScientificExponentButton.MouseMove
         ' The hover frame and the hint in Label8 are set on every mouse move over the key.
-        PictureSecond.Image = My.Resources.kuang
+        ScientificExponentButton.Image = My.Resources.kuang
         Label8.Text = " " & "采用科学计数法输入数值，如1.2345E+67表示1.2345*10^67，快捷键为`"
     End Sub
-    Private Sub com_ej_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureSecond.MouseUp
-        PictureSecond.Image = My.Resources.kuang
+    Private Sub com_ej_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ScientificExponentButton.MouseUp
+        ScientificExponentButton.Image = My.Resources.kuang
     End Sub
     Private Sub ApplyScientificExponent()
         ' Adds "E+" only under all five conditions: Option5 is checked, Textcl is at most 18,

@@ -2,7 +2,7 @@ Partial Friend Class CalculatorForm
     Inherits System.Windows.Forms.Form
 
     Public WithEvents Option1 As System.Windows.Forms.RadioButton
-    Public WithEvents PictureSecond As System.Windows.Forms.PictureBox
+    Public WithEvents ScientificExponentButton As System.Windows.Forms.PictureBox
     Public WithEvents ModuloButton As System.Windows.Forms.PictureBox
 
     ''' <summary>

@@ -19,11 +19,11 @@ Partial Friend Class CalculatorForm
 		Me.Text5 = New System.Windows.Forms.TextBox
 		Me.Text6 = New System.Windows.Forms.TextBox
 		Me.PcButton = New System.Windows.Forms.PictureBox
-		Me.LessThanButton = New System.Windows.Forms.PictureBox
-		Me.DmsButton = New System.Windows.Forms.PictureBox
-		Me.DddButton = New System.Windows.Forms.PictureBox
+		Me.FractionToDecimalButton = New System.Windows.Forms.PictureBox
+		Me.DmsToDegreesButton = New System.Windows.Forms.PictureBox
+		Me.DegreesToDmsButton = New System.Windows.Forms.PictureBox
 		Me.Line1 = New System.Windows.Forms.Label
-		Me.PercentLabel = New System.Windows.Forms.Label
+		Me.PcLabel = New System.Windows.Forms.Label
 		Me.Label1 = New System.Windows.Forms.Label
 		Me.Label2 = New System.Windows.Forms.Label
 		Me.Label3 = New System.Windows.Forms.Label
@@ -62,9 +62,9 @@ Partial Friend Class CalculatorForm
 		Me.Delxx = New System.Windows.Forms.ToolStripMenuItem
 		Me.Tools = New System.Windows.Forms.ToolStripMenuItem
 		Me.UnitConversionMenu = New System.Windows.Forms.ToolStripMenuItem
-		Me.ExpressionMenu = New System.Windows.Forms.ToolStripMenuItem
+		Me.DaysBetweenMenu = New System.Windows.Forms.ToolStripMenuItem
 		Me.Tshui = New System.Windows.Forms.ToolStripMenuItem
-		Me.HistoryMenu = New System.Windows.Forms.ToolStripMenuItem
+		Me.CalendarMenu = New System.Windows.Forms.ToolStripMenuItem
 		Me.TLixi = New System.Windows.Forms.ToolStripMenuItem
 		Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
 		Me.HHelp = New System.Windows.Forms.ToolStripMenuItem
@@ -93,19 +93,19 @@ Partial Friend Class CalculatorForm
 		Me.Com_pingfang = New System.Windows.Forms.PictureBox
 		Me.Com_kailifang = New System.Windows.Forms.PictureBox
 		Me.Com_lifang = New System.Windows.Forms.PictureBox
-		Me.FractionButton = New System.Windows.Forms.PictureBox
-		Me.EulerNumberButton = New System.Windows.Forms.PictureBox
-		Me.DivideButton2 = New System.Windows.Forms.PictureBox
-		Me.ClearButton = New System.Windows.Forms.PictureBox
-		Me.BackspaceButton = New System.Windows.Forms.PictureBox
-		Me.EqualsButton = New System.Windows.Forms.PictureBox
+		Me.MemoryFButton = New System.Windows.Forms.PictureBox
+		Me.MemoryEButton = New System.Windows.Forms.PictureBox
+		Me.MemoryDButton = New System.Windows.Forms.PictureBox
+		Me.MemoryCButton = New System.Windows.Forms.PictureBox
+		Me.MemoryBButton = New System.Windows.Forms.PictureBox
+		Me.MemoryAButton = New System.Windows.Forms.PictureBox
 		Me.AnswerButton = New System.Windows.Forms.PictureBox
 		Me.Com_zhengfu = New System.Windows.Forms.PictureBox
 		Me.Com_dian = New System.Windows.Forms.PictureBox
-		Me.DigitZeroButton = New System.Windows.Forms.PictureBox
+		Me.Digit0Button = New System.Windows.Forms.PictureBox
 		Me.Com_jian = New System.Windows.Forms.PictureBox
 		Me.AddButton = New System.Windows.Forms.PictureBox
-		Me.DigitThreeButton = New System.Windows.Forms.PictureBox
+		Me.Digit3Button = New System.Windows.Forms.PictureBox
 		Me.Digit2Button = New System.Windows.Forms.PictureBox
 		Me.Digit1Button = New System.Windows.Forms.PictureBox
 		Me.DivideButton = New System.Windows.Forms.PictureBox
@@ -122,14 +122,14 @@ Partial Friend Class CalculatorForm
 		Me.Com_back = New System.Windows.Forms.PictureBox
 		Me.Com_undo = New System.Windows.Forms.PictureBox
 		Me.Img_Ce = New System.Windows.Forms.PictureBox
-		Me.PictureSecond = New System.Windows.Forms.PictureBox
+		Me.ScientificExponentButton = New System.Windows.Forms.PictureBox
 		Me.ModuloButton = New System.Windows.Forms.PictureBox
 		Me.Ttongji = New System.Windows.Forms.ToolStripMenuItem
 		Me.Frame4.SuspendLayout()
 		CType(Me.PcButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.LessThanButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.DmsButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.DddButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.FractionToDecimalButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.DmsToDegreesButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.DegreesToDmsButton, System.ComponentModel.ISupportInitialize).BeginInit()
 		Me.Frame3.SuspendLayout()
 		Me.Frame2.SuspendLayout()
 		Me.Frame1.SuspendLayout()
@@ -156,19 +156,19 @@ Partial Friend Class CalculatorForm
 		CType(Me.Com_pingfang, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_kailifang, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_lifang, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.FractionButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.EulerNumberButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.DivideButton2, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.ClearButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.BackspaceButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.EqualsButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryFButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryEButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryDButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryCButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryBButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.MemoryAButton, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.AnswerButton, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_zhengfu, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_dian, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.DigitZeroButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Digit0Button, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_jian, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.AddButton, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.DigitThreeButton, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.Digit3Button, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Digit2Button, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Digit1Button, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.DivideButton, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -185,7 +185,7 @@ Partial Friend Class CalculatorForm
 		CType(Me.Com_back, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Com_undo, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.Img_Ce, System.ComponentModel.ISupportInitialize).BeginInit()
-		CType(Me.PictureSecond, System.ComponentModel.ISupportInitialize).BeginInit()
+		CType(Me.ScientificExponentButton, System.ComponentModel.ISupportInitialize).BeginInit()
 		CType(Me.ModuloButton, System.ComponentModel.ISupportInitialize).BeginInit()
 		Me.SuspendLayout()
 		'
@@ -248,11 +248,11 @@ Partial Friend Class CalculatorForm
 		Me.Frame4.Controls.Add(Me.Text5)
 		Me.Frame4.Controls.Add(Me.Text6)
 		Me.Frame4.Controls.Add(Me.PcButton)
-		Me.Frame4.Controls.Add(Me.LessThanButton)
-		Me.Frame4.Controls.Add(Me.DmsButton)
-		Me.Frame4.Controls.Add(Me.DddButton)
+		Me.Frame4.Controls.Add(Me.FractionToDecimalButton)
+		Me.Frame4.Controls.Add(Me.DmsToDegreesButton)
+		Me.Frame4.Controls.Add(Me.DegreesToDmsButton)
 		Me.Frame4.Controls.Add(Me.Line1)
-		Me.Frame4.Controls.Add(Me.PercentLabel)
+		Me.Frame4.Controls.Add(Me.PcLabel)
 		Me.Frame4.Controls.Add(Me.Label1)
 		Me.Frame4.Controls.Add(Me.Label2)
 		Me.Frame4.Controls.Add(Me.Label3)
@@ -440,32 +440,32 @@ Partial Friend Class CalculatorForm
 		Me.PcButton.TabIndex = 37
 		Me.PcButton.TabStop = False
 		'
-		'LessThanButton
+		'FractionToDecimalButton
 		'
-		Me.LessThanButton.BackgroundImage = CType(resources.GetObject("Com_xiao.BackgroundImage"), System.Drawing.Image)
-		Me.LessThanButton.Location = New System.Drawing.Point(296, 24)
-		Me.LessThanButton.Name = "Com_xiao"
-		Me.LessThanButton.Size = New System.Drawing.Size(41, 55)
-		Me.LessThanButton.TabIndex = 38
-		Me.LessThanButton.TabStop = False
+		Me.FractionToDecimalButton.BackgroundImage = CType(resources.GetObject("Com_xiao.BackgroundImage"), System.Drawing.Image)
+		Me.FractionToDecimalButton.Location = New System.Drawing.Point(296, 24)
+		Me.FractionToDecimalButton.Name = "Com_xiao"
+		Me.FractionToDecimalButton.Size = New System.Drawing.Size(41, 55)
+		Me.FractionToDecimalButton.TabIndex = 38
+		Me.FractionToDecimalButton.TabStop = False
 		'
-		'DmsButton
+		'DmsToDegreesButton
 		'
-		Me.DmsButton.BackgroundImage = CType(resources.GetObject("Com_dms.BackgroundImage"), System.Drawing.Image)
-		Me.DmsButton.Location = New System.Drawing.Point(104, 56)
-		Me.DmsButton.Name = "Com_dms"
-		Me.DmsButton.Size = New System.Drawing.Size(63, 25)
-		Me.DmsButton.TabIndex = 39
-		Me.DmsButton.TabStop = False
+		Me.DmsToDegreesButton.BackgroundImage = CType(resources.GetObject("Com_dms.BackgroundImage"), System.Drawing.Image)
+		Me.DmsToDegreesButton.Location = New System.Drawing.Point(104, 56)
+		Me.DmsToDegreesButton.Name = "Com_dms"
+		Me.DmsToDegreesButton.Size = New System.Drawing.Size(63, 25)
+		Me.DmsToDegreesButton.TabIndex = 39
+		Me.DmsToDegreesButton.TabStop = False
 		'
-		'DddButton
+		'DegreesToDmsButton
 		'
-		Me.DddButton.BackgroundImage = CType(resources.GetObject("Com_ddd.BackgroundImage"), System.Drawing.Image)
-		Me.DddButton.Location = New System.Drawing.Point(24, 56)
-		Me.DddButton.Name = "Com_ddd"
-		Me.DddButton.Size = New System.Drawing.Size(63, 25)
-		Me.DddButton.TabIndex = 40
-		Me.DddButton.TabStop = False
+		Me.DegreesToDmsButton.BackgroundImage = CType(resources.GetObject("Com_ddd.BackgroundImage"), System.Drawing.Image)
+		Me.DegreesToDmsButton.Location = New System.Drawing.Point(24, 56)
+		Me.DegreesToDmsButton.Name = "Com_ddd"
+		Me.DegreesToDmsButton.Size = New System.Drawing.Size(63, 25)
+		Me.DegreesToDmsButton.TabIndex = 40
+		Me.DegreesToDmsButton.TabStop = False
 		'
 		'Line1
 		'
@@ -475,18 +475,18 @@ Partial Friend Class CalculatorForm
 		Me.Line1.Size = New System.Drawing.Size(40, 1)
 		Me.Line1.TabIndex = 41
 		'
-		'PercentLabel
+		'PcLabel
 		'
-		Me.PercentLabel.BackColor = System.Drawing.Color.Transparent
-		Me.PercentLabel.Cursor = System.Windows.Forms.Cursors.Default
-		Me.PercentLabel.Font = New System.Drawing.Font("Times New Roman", 42.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-		Me.PercentLabel.ForeColor = System.Drawing.Color.Red
-		Me.PercentLabel.Location = New System.Drawing.Point(408, 21)
-		Me.PercentLabel.Name = "L_pc"
-		Me.PercentLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.PercentLabel.Size = New System.Drawing.Size(41, 57)
-		Me.PercentLabel.TabIndex = 28
-		Me.PercentLabel.Text = "P"
+		Me.PcLabel.BackColor = System.Drawing.Color.Transparent
+		Me.PcLabel.Cursor = System.Windows.Forms.Cursors.Default
+		Me.PcLabel.Font = New System.Drawing.Font("Times New Roman", 42.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+		Me.PcLabel.ForeColor = System.Drawing.Color.Red
+		Me.PcLabel.Location = New System.Drawing.Point(408, 21)
+		Me.PcLabel.Name = "L_pc"
+		Me.PcLabel.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.PcLabel.Size = New System.Drawing.Size(41, 57)
+		Me.PcLabel.TabIndex = 28
+		Me.PcLabel.Text = "P"
 		'
 		'Label1
 		'
@@ -909,7 +909,7 @@ Partial Friend Class CalculatorForm
 		'
 		'Tools
 		'
-		Me.Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UnitConversionMenu, Me.ExpressionMenu, Me.Tshui, Me.HistoryMenu, Me.TLixi, Me.Ttongji})
+		Me.Tools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UnitConversionMenu, Me.DaysBetweenMenu, Me.Tshui, Me.CalendarMenu, Me.TLixi, Me.Ttongji})
 		Me.Tools.Name = "Tools"
 		Me.Tools.Size = New System.Drawing.Size(57, 20)
 		Me.Tools.Text = "工具(&T)"
@@ -920,11 +920,11 @@ Partial Friend Class CalculatorForm
 		Me.UnitConversionMenu.Size = New System.Drawing.Size(172, 22)
 		Me.UnitConversionMenu.Text = "单位转换(&Z)"
 		'
-		'ExpressionMenu
+		'DaysBetweenMenu
 		'
-		Me.ExpressionMenu.Name = "TJsts"
-		Me.ExpressionMenu.Size = New System.Drawing.Size(172, 22)
-		Me.ExpressionMenu.Text = "计算间隔天数(&D)"
+		Me.DaysBetweenMenu.Name = "TJsts"
+		Me.DaysBetweenMenu.Size = New System.Drawing.Size(172, 22)
+		Me.DaysBetweenMenu.Text = "计算间隔天数(&D)"
 		'
 		'Tshui
 		'
@@ -932,11 +932,11 @@ Partial Friend Class CalculatorForm
 		Me.Tshui.Size = New System.Drawing.Size(172, 22)
 		Me.Tshui.Text = "计算个人所得税(&S)"
 		'
-		'HistoryMenu
+		'CalendarMenu
 		'
-		Me.HistoryMenu.Name = "Tli"
-		Me.HistoryMenu.Size = New System.Drawing.Size(172, 22)
-		Me.HistoryMenu.Text = "阴阳历转换(&R)"
+		Me.CalendarMenu.Name = "Tli"
+		Me.CalendarMenu.Size = New System.Drawing.Size(172, 22)
+		Me.CalendarMenu.Text = "阴阳历转换(&R)"
 		'
 		'TLixi
 		'
@@ -1175,59 +1175,59 @@ Partial Friend Class CalculatorForm
 		Me.Com_lifang.TabIndex = 62
 		Me.Com_lifang.TabStop = False
 		'
-		'FractionButton
+		'MemoryFButton
 		'
-		Me.FractionButton.BackgroundImage = CType(resources.GetObject("Com_f.BackgroundImage"), System.Drawing.Image)
-		Me.FractionButton.Location = New System.Drawing.Point(484, 315)
-		Me.FractionButton.Name = "Com_f"
-		Me.FractionButton.Size = New System.Drawing.Size(41, 25)
-		Me.FractionButton.TabIndex = 63
-		Me.FractionButton.TabStop = False
+		Me.MemoryFButton.BackgroundImage = CType(resources.GetObject("Com_f.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryFButton.Location = New System.Drawing.Point(484, 315)
+		Me.MemoryFButton.Name = "Com_f"
+		Me.MemoryFButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryFButton.TabIndex = 63
+		Me.MemoryFButton.TabStop = False
 		'
-		'EulerNumberButton
+		'MemoryEButton
 		'
-		Me.EulerNumberButton.BackgroundImage = CType(resources.GetObject("Com_e.BackgroundImage"), System.Drawing.Image)
-		Me.EulerNumberButton.Location = New System.Drawing.Point(436, 315)
-		Me.EulerNumberButton.Name = "Com_e"
-		Me.EulerNumberButton.Size = New System.Drawing.Size(41, 25)
-		Me.EulerNumberButton.TabIndex = 64
-		Me.EulerNumberButton.TabStop = False
+		Me.MemoryEButton.BackgroundImage = CType(resources.GetObject("Com_e.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryEButton.Location = New System.Drawing.Point(436, 315)
+		Me.MemoryEButton.Name = "Com_e"
+		Me.MemoryEButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryEButton.TabIndex = 64
+		Me.MemoryEButton.TabStop = False
 		'
-		'DivideButton2
+		'MemoryDButton
 		'
-		Me.DivideButton2.BackgroundImage = CType(resources.GetObject("Com_d.BackgroundImage"), System.Drawing.Image)
-		Me.DivideButton2.Location = New System.Drawing.Point(388, 315)
-		Me.DivideButton2.Name = "Com_d"
-		Me.DivideButton2.Size = New System.Drawing.Size(41, 25)
-		Me.DivideButton2.TabIndex = 65
-		Me.DivideButton2.TabStop = False
+		Me.MemoryDButton.BackgroundImage = CType(resources.GetObject("Com_d.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryDButton.Location = New System.Drawing.Point(388, 315)
+		Me.MemoryDButton.Name = "Com_d"
+		Me.MemoryDButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryDButton.TabIndex = 65
+		Me.MemoryDButton.TabStop = False
 		'
-		'ClearButton
+		'MemoryCButton
 		'
-		Me.ClearButton.BackgroundImage = CType(resources.GetObject("Com_c.BackgroundImage"), System.Drawing.Image)
-		Me.ClearButton.Location = New System.Drawing.Point(340, 315)
-		Me.ClearButton.Name = "Com_c"
-		Me.ClearButton.Size = New System.Drawing.Size(41, 25)
-		Me.ClearButton.TabIndex = 66
-		Me.ClearButton.TabStop = False
+		Me.MemoryCButton.BackgroundImage = CType(resources.GetObject("Com_c.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryCButton.Location = New System.Drawing.Point(340, 315)
+		Me.MemoryCButton.Name = "Com_c"
+		Me.MemoryCButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryCButton.TabIndex = 66
+		Me.MemoryCButton.TabStop = False
 		'
-		'BackspaceButton
+		'MemoryBButton
 		'
-		Me.BackspaceButton.BackgroundImage = CType(resources.GetObject("Com_b.BackgroundImage"), System.Drawing.Image)
-		Me.BackspaceButton.Location = New System.Drawing.Point(292, 315)
-		Me.BackspaceButton.Name = "Com_b"
-		Me.BackspaceButton.Size = New System.Drawing.Size(41, 25)
-		Me.BackspaceButton.TabIndex = 67
-		Me.BackspaceButton.TabStop = False
+		Me.MemoryBButton.BackgroundImage = CType(resources.GetObject("Com_b.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryBButton.Location = New System.Drawing.Point(292, 315)
+		Me.MemoryBButton.Name = "Com_b"
+		Me.MemoryBButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryBButton.TabIndex = 67
+		Me.MemoryBButton.TabStop = False
 		'
-		'EqualsButton
+		'MemoryAButton
 		'
-		Me.EqualsButton.BackgroundImage = CType(resources.GetObject("Com_a.BackgroundImage"), System.Drawing.Image)
-		Me.EqualsButton.Location = New System.Drawing.Point(244, 315)
-		Me.EqualsButton.Name = "Com_a"
-		Me.EqualsButton.Size = New System.Drawing.Size(41, 25)
-		Me.EqualsButton.TabIndex = 68
-		Me.EqualsButton.TabStop = False
+		Me.MemoryAButton.BackgroundImage = CType(resources.GetObject("Com_a.BackgroundImage"), System.Drawing.Image)
+		Me.MemoryAButton.Location = New System.Drawing.Point(244, 315)
+		Me.MemoryAButton.Name = "Com_a"
+		Me.MemoryAButton.Size = New System.Drawing.Size(41, 25)
+		Me.MemoryAButton.TabIndex = 68
+		Me.MemoryAButton.TabStop = False
 		'
 		'AnswerButton
 		'
@@ -1256,14 +1256,14 @@ Partial Friend Class CalculatorForm
 		Me.Com_dian.TabIndex = 71
 		Me.Com_dian.TabStop = False
 		'
-		'DigitZeroButton
+		'Digit0Button
 		'
-		Me.DigitZeroButton.BackgroundImage = CType(resources.GetObject("Com_0.BackgroundImage"), System.Drawing.Image)
-		Me.DigitZeroButton.Location = New System.Drawing.Point(244, 283)
-		Me.DigitZeroButton.Name = "Com_0"
-		Me.DigitZeroButton.Size = New System.Drawing.Size(41, 25)
-		Me.DigitZeroButton.TabIndex = 72
-		Me.DigitZeroButton.TabStop = False
+		Me.Digit0Button.BackgroundImage = CType(resources.GetObject("Com_0.BackgroundImage"), System.Drawing.Image)
+		Me.Digit0Button.Location = New System.Drawing.Point(244, 283)
+		Me.Digit0Button.Name = "Com_0"
+		Me.Digit0Button.Size = New System.Drawing.Size(41, 25)
+		Me.Digit0Button.TabIndex = 72
+		Me.Digit0Button.TabStop = False
 		'
 		'Com_jian
 		'
@@ -1283,14 +1283,14 @@ Partial Friend Class CalculatorForm
 		Me.AddButton.TabIndex = 74
 		Me.AddButton.TabStop = False
 		'
-		'DigitThreeButton
+		'Digit3Button
 		'
-		Me.DigitThreeButton.BackgroundImage = CType(resources.GetObject("Com_3.BackgroundImage"), System.Drawing.Image)
-		Me.DigitThreeButton.Location = New System.Drawing.Point(340, 251)
-		Me.DigitThreeButton.Name = "Com_3"
-		Me.DigitThreeButton.Size = New System.Drawing.Size(41, 25)
-		Me.DigitThreeButton.TabIndex = 75
-		Me.DigitThreeButton.TabStop = False
+		Me.Digit3Button.BackgroundImage = CType(resources.GetObject("Com_3.BackgroundImage"), System.Drawing.Image)
+		Me.Digit3Button.Location = New System.Drawing.Point(340, 251)
+		Me.Digit3Button.Name = "Com_3"
+		Me.Digit3Button.Size = New System.Drawing.Size(41, 25)
+		Me.Digit3Button.TabIndex = 75
+		Me.Digit3Button.TabStop = False
 		'
 		'Digit2Button
 		'
@@ -1436,14 +1436,14 @@ Partial Friend Class CalculatorForm
 		Me.Img_Ce.TabIndex = 91
 		Me.Img_Ce.TabStop = False
 		'
-		'PictureSecond
+		'ScientificExponentButton
 		'
-		Me.PictureSecond.BackgroundImage = CType(resources.GetObject("com_ej.BackgroundImage"), System.Drawing.Image)
-		Me.PictureSecond.Location = New System.Drawing.Point(340, 155)
-		Me.PictureSecond.Name = "com_ej"
-		Me.PictureSecond.Size = New System.Drawing.Size(41, 25)
-		Me.PictureSecond.TabIndex = 93
-		Me.PictureSecond.TabStop = False
+		Me.ScientificExponentButton.BackgroundImage = CType(resources.GetObject("com_ej.BackgroundImage"), System.Drawing.Image)
+		Me.ScientificExponentButton.Location = New System.Drawing.Point(340, 155)
+		Me.ScientificExponentButton.Name = "com_ej"
+		Me.ScientificExponentButton.Size = New System.Drawing.Size(41, 25)
+		Me.ScientificExponentButton.TabIndex = 93
+		Me.ScientificExponentButton.TabStop = False
 		'
 		'ModuloButton
 		'
@@ -1467,7 +1467,7 @@ Partial Friend Class CalculatorForm
 		Me.BackColor = System.Drawing.SystemColors.Control
 		Me.ClientSize = New System.Drawing.Size(529, 497)
 		Me.Controls.Add(Me.ModuloButton)
-		Me.Controls.Add(Me.PictureSecond)
+		Me.Controls.Add(Me.ScientificExponentButton)
 		Me.Controls.Add(Me.Text9)
 		Me.Controls.Add(Me.Option10)
 		Me.Controls.Add(Me.Option9)
@@ -1500,19 +1500,19 @@ Partial Friend Class CalculatorForm
 		Me.Controls.Add(Me.Com_pingfang)
 		Me.Controls.Add(Me.Com_kailifang)
 		Me.Controls.Add(Me.Com_lifang)
-		Me.Controls.Add(Me.FractionButton)
-		Me.Controls.Add(Me.EulerNumberButton)
-		Me.Controls.Add(Me.DivideButton2)
-		Me.Controls.Add(Me.ClearButton)
-		Me.Controls.Add(Me.BackspaceButton)
-		Me.Controls.Add(Me.EqualsButton)
+		Me.Controls.Add(Me.MemoryFButton)
+		Me.Controls.Add(Me.MemoryEButton)
+		Me.Controls.Add(Me.MemoryDButton)
+		Me.Controls.Add(Me.MemoryCButton)
+		Me.Controls.Add(Me.MemoryBButton)
+		Me.Controls.Add(Me.MemoryAButton)
 		Me.Controls.Add(Me.AnswerButton)
 		Me.Controls.Add(Me.Com_zhengfu)
 		Me.Controls.Add(Me.Com_dian)
-		Me.Controls.Add(Me.DigitZeroButton)
+		Me.Controls.Add(Me.Digit0Button)
 		Me.Controls.Add(Me.Com_jian)
 		Me.Controls.Add(Me.AddButton)
-		Me.Controls.Add(Me.DigitThreeButton)
+		Me.Controls.Add(Me.Digit3Button)
 		Me.Controls.Add(Me.Digit2Button)
 		Me.Controls.Add(Me.Digit1Button)
 		Me.Controls.Add(Me.DivideButton)
@@ -1547,9 +1547,9 @@ Partial Friend Class CalculatorForm
 		Me.Frame4.ResumeLayout(False)
 		Me.Frame4.PerformLayout()
 		CType(Me.PcButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.LessThanButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.DmsButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.DddButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.FractionToDecimalButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.DmsToDegreesButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.DegreesToDmsButton, System.ComponentModel.ISupportInitialize).EndInit()
 		Me.Frame3.ResumeLayout(False)
 		Me.Frame3.PerformLayout()
 		Me.Frame2.ResumeLayout(False)
@@ -1578,19 +1578,19 @@ Partial Friend Class CalculatorForm
 		CType(Me.Com_pingfang, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_kailifang, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_lifang, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.FractionButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.EulerNumberButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.DivideButton2, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.ClearButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.BackspaceButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.EqualsButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryFButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryEButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryDButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryCButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryBButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.MemoryAButton, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.AnswerButton, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_zhengfu, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_dian, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.DigitZeroButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Digit0Button, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_jian, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.AddButton, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.DigitThreeButton, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.Digit3Button, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Digit2Button, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Digit1Button, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.DivideButton, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1607,7 +1607,7 @@ Partial Friend Class CalculatorForm
 		CType(Me.Com_back, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Com_undo, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.Img_Ce, System.ComponentModel.ISupportInitialize).EndInit()
-		CType(Me.PictureSecond, System.ComponentModel.ISupportInitialize).EndInit()
+		CType(Me.ScientificExponentButton, System.ComponentModel.ISupportInitialize).EndInit()
 		CType(Me.ModuloButton, System.ComponentModel.ISupportInitialize).EndInit()
 		Me.ResumeLayout(False)
 		Me.PerformLayout()

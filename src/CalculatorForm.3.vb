@@ -194,7 +194,7 @@ l:
                 Case Keys.D8, Keys.NumPad8 '8
                     PressDigit8()
                 Case Keys.D9, Keys.NumPad9 '9
-                    InsertDigit9()
+                    PressDigit9()
                 Case Keys.D0, Keys.NumPad0 '0
                     PressDigit0()
                 Case Keys.S 'abs
@@ -222,7 +222,7 @@ l:
                 Case Keys.P 'pai
                     InsertPi()
                 Case Keys.N 'ran
-                    RandomClick()
+                    InsertRandom()
                 Case Keys.I 'sin
                     Com_sin_Ck()
                 Case Keys.O 'cos
@@ -248,7 +248,7 @@ l:
                 Case Keys.F 'f
                     RecallMemoryF()
                 Case Keys.Q '根号
-                    SquareRootClick()
+                    ApplySquareRoot()
                 Case Keys.W '介次根
                     Com_kailifang_Ck()
                 Case Keys.M '度分秒
@@ -326,8 +326,8 @@ l:
             dengyu = True
         End If
     End Sub
-    Private Sub Com_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DigitZeroButton.MouseDown
-        DigitZeroButton.Image = My.Resources.kuang2
+    Private Sub Com_0_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit0Button.MouseDown
+        Digit0Button.Image = My.Resources.kuang2
         If Check1.Checked = False Then
             PressDigit0()
         Else
@@ -340,12 +340,12 @@ l:
         End If
     End Sub
 
-    Private Sub Com_0_MouseLeave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DigitZeroButton.MouseLeave
-        DigitZeroButton.Image = My.Resources.NullImage
+    Private Sub Com_0_MouseLeave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Digit0Button.MouseLeave
+        Digit0Button.Image = My.Resources.NullImage
     End Sub
 
-    Private Sub Com_0_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DigitZeroButton.MouseMove
-        DigitZeroButton.Image = My.Resources.kuang
+    Private Sub Com_0_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit0Button.MouseMove
+        Digit0Button.Image = My.Resources.kuang
         Label8.Text = " 数字键0，快捷键为0，若想插入以前算式请先选中↑"
     End Sub
     Private Sub PressDigit1()
@@ -498,8 +498,8 @@ l:
         End If
     End Sub
 
-    Private Sub Com_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DigitThreeButton.MouseDown
-        DigitThreeButton.Image = My.Resources.kuang2
+    Private Sub Com_3_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit3Button.MouseDown
+        Digit3Button.Image = My.Resources.kuang2
         If Check1.Checked = False Then
             PressDigit3()
         Else
@@ -508,12 +508,12 @@ l:
         End If
     End Sub
 
-    Private Sub Com_3_MouseLeave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles DigitThreeButton.MouseLeave
-        DigitThreeButton.Image = My.Resources.NullImage
+    Private Sub Com_3_MouseLeave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Digit3Button.MouseLeave
+        Digit3Button.Image = My.Resources.NullImage
     End Sub
 
-    Private Sub Com_3_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DigitThreeButton.MouseMove
-        DigitThreeButton.Image = My.Resources.kuang
+    Private Sub Com_3_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit3Button.MouseMove
+        Digit3Button.Image = My.Resources.kuang
         Label8.Text = " 数字键3，快捷键为3，若想插入以前算式请先选中↑"
     End Sub
     Private Sub PressDigit4()

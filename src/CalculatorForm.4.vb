@@ -7,7 +7,7 @@ Partial Friend Class CalculatorForm
 	''' MouseLeave clears the image. The pressed image stays until the next MouseMove.
 	''' </summary>
 	Private Sub Com_8_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit8Button.MouseDown
-		Digit8Button.Image = My.Resources.Resources.kuang2
+		Digit8Button.Image = My.Resources.kuang2
 		
 		' With the tick box set, this key puts earlier formula History(7) into the formula line
 		' instead of a digit. The box is then cleared, so the alternate action applies to one
@@ -20,13 +20,13 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_8_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Digit8Button.MouseLeave
-		Digit8Button.Image = My.Resources.Resources.NullImage
+		Digit8Button.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_8_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit8Button.MouseMove
-		Digit8Button.Image = My.Resources.Resources.kuang
+		Digit8Button.Image = My.Resources.kuang
 		Label8.Text = " 数字键8，快捷键为8，若想插入以前算式请先选中↑"
 	End Sub
-	Private Sub InsertDigit9()
+	Private Sub PressDigit9()
 		If Option4.Checked Or Option5.Checked Then
 			' When the display is flagged to be cleared, the next digit starts a new expression:
 			' the formula line is emptied and the entry resets to 0 before the digit is added.
@@ -60,20 +60,20 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_9_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit9Button.MouseDown
-		Digit9Button.Image = My.Resources.Resources.kuang2
+		Digit9Button.Image = My.Resources.kuang2
 		
 		If Not Check1.Checked Then
-			Call InsertDigit9()
+			Call PressDigit9()
 		Else
 			Text1.Text = History(8)
 			Check1.Checked = False
 		End If
 	End Sub
 	Private Sub Com_9_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Digit9Button.MouseLeave
-		Digit9Button.Image = My.Resources.Resources.NullImage
+		Digit9Button.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_9_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Digit9Button.MouseMove
-		Digit9Button.Image = My.Resources.Resources.kuang
+		Digit9Button.Image = My.Resources.kuang
 		Label8.Text = " 数字键9，快捷键为9，若想插入以前算式请先选中↑"
 	End Sub
 	''' <summary>
@@ -89,7 +89,7 @@ Partial Friend Class CalculatorForm
 			' Recall is refused once Textcl passes 19. Setting Textcl to 20 then blocks both digit
 			' entry (which needs 18 or less) and a second recall, until something resets Textcl.
 			If Textcl <= 19 Then
-				Text2.Text = ScratchTextA
+				Text2.Text = _memoryA
 				Textcl = 20
 				zhengfu = True
 				dengyu = True '可以等于标记等于真
@@ -106,11 +106,11 @@ Partial Friend Class CalculatorForm
 	''' ones stay below.
 	''' </summary>
 	Private Sub StoreMemoryA()
-		ScratchTextA = Text2.Text
-		Text9.Text = "存储器值：A = " & ScratchTextA & vbCrLf & Text9.Text
+		_memoryA = Text2.Text
+		Text9.Text = "存储器值：A = " & _memoryA & vbCrLf & Text9.Text
 	End Sub
-	Private Sub Com_a_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles EqualsButton.MouseDown
-		EqualsButton.Image = My.Resources.Resources.kuang2
+	Private Sub Com_a_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryAButton.MouseDown
+		MemoryAButton.Image = My.Resources.kuang2
 		
 		' This button recalls memory A. With the tick box set it stores the entry into A instead,
 		' and the box is then cleared.
@@ -121,11 +121,11 @@ Partial Friend Class CalculatorForm
 			Check1.Checked = False
 		End If
 	End Sub
-	Private Sub Com_a_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EqualsButton.MouseLeave
-		EqualsButton.Image = My.Resources.Resources.NullImage
+	Private Sub Com_a_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryAButton.MouseLeave
+		MemoryAButton.Image = My.Resources.NullImage
 	End Sub
-	Private Sub Com_a_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles EqualsButton.MouseMove
-		EqualsButton.Image = My.Resources.Resources.kuang
+	Private Sub Com_a_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryAButton.MouseMove
+		MemoryAButton.Image = My.Resources.kuang
 		Label8.Text = " 存储器A，快捷键为A ，若想存储结果框中的值请先选中↑，快捷键为Shift+A "
 	End Sub
 	''' <summary>
@@ -159,14 +159,14 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_abs_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_abs.MouseDown
-		Com_abs.Image = My.Resources.Resources.kuang2
+		Com_abs.Image = My.Resources.kuang2
 		Com_abs_Ck()
 	End Sub
 	Private Sub Com_abs_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_abs.MouseLeave
-		Com_abs.Image = My.Resources.Resources.NullImage
+		Com_abs.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_abs_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_abs.MouseMove
-		Com_abs.Image = My.Resources.Resources.kuang
+		Com_abs.Image = My.Resources.kuang
 		Label8.Text = " 绝对值函数，快捷键为S"
 	End Sub
 	''' <summary>
@@ -223,7 +223,7 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_acos_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_acos.MouseDown
-		Com_acos.Image = My.Resources.Resources.kuang2
+		Com_acos.Image = My.Resources.kuang2
 		If Not Check1.Checked Then
 			Call Com_acos_Ck()
 		Else
@@ -232,10 +232,10 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_acos_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_acos.MouseLeave
-		Com_acos.Image = My.Resources.Resources.NullImage
+		Com_acos.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_acos_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_acos.MouseMove
-		Com_acos.Image = My.Resources.Resources.kuang
+		Com_acos.Image = My.Resources.kuang
 		
 		Label8.Text = " 反余弦函数，快捷键为Shift+O，若计算反双曲余弦，请先选中↑"
 	End Sub
@@ -258,14 +258,14 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_ans_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles AnswerButton.MouseDown
-		AnswerButton.Image = My.Resources.Resources.kuang2
+		AnswerButton.Image = My.Resources.kuang2
 		RecallLastAnswer()
 	End Sub
 	Private Sub Com_ans_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles AnswerButton.MouseLeave
-		AnswerButton.Image = My.Resources.Resources.NullImage
+		AnswerButton.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_ans_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles AnswerButton.MouseMove
-		AnswerButton.Image = My.Resources.Resources.kuang
+		AnswerButton.Image = My.Resources.kuang
 		Label8.Text = " 输入上次计算的结果，快捷键为Shift+N"
 	End Sub
 	''' <summary>
@@ -322,7 +322,7 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_asin_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_asin.MouseDown
-		Com_asin.Image = My.Resources.Resources.kuang2
+		Com_asin.Image = My.Resources.kuang2
 		If Not Check1.Checked Then
 			Call Com_asin_Ck()
 		Else
@@ -331,10 +331,10 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_asin_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_asin.MouseLeave
-		Com_asin.Image = My.Resources.Resources.NullImage
+		Com_asin.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_asin_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_asin.MouseMove
-		Com_asin.Image = My.Resources.Resources.kuang
+		Com_asin.Image = My.Resources.kuang
 		Label8.Text = " 反正弦函数，快捷键为Shift+I，若计算反双曲正弦请先选中↑"
 	End Sub
 	Private Sub Com_atan_Ck()
@@ -387,7 +387,7 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_atan_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_atan.MouseDown
-		Com_atan.Image = My.Resources.Resources.kuang2
+		Com_atan.Image = My.Resources.kuang2
 		If Not Check1.Checked Then
 			Call Com_atan_Ck()
 		Else
@@ -396,14 +396,14 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	Private Sub Com_atan_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_atan.MouseLeave
-		Com_atan.Image = My.Resources.Resources.NullImage
+		Com_atan.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_atan_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_atan.MouseMove
-		Com_atan.Image = My.Resources.Resources.kuang
+		Com_atan.Image = My.Resources.kuang
 		Label8.Text = " 反正切函数，快捷键为Shift+T，若计算反双曲正切请先选中↑"
 	End Sub
 	''' <summary>
-	''' Memory B is held in _lastInput. Unlike memory A, recalling it also leaves exponent mode.
+	''' Unlike memory A, recalling memory B also leaves exponent mode.
 	''' </summary>
 	Private Sub RecallMemoryB()
 		If Option5.Checked Then
@@ -412,7 +412,7 @@ Partial Friend Class CalculatorForm
 				shuanshi = False
 			End If
 			If Textcl <= 19 Then
-				Text2.Text = _lastInput
+				Text2.Text = _memoryB
 				Textcl = 20
 				zhengfu = True
 				dengyu = True
@@ -424,14 +424,14 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	''' <summary>
-	''' Storing overwrites _lastInput with the current entry.
+	''' Storing overwrites _memoryB with the current entry.
 	''' </summary>
 	Private Sub StoreMemoryB()
-		_lastInput = Text2.Text
-		Text9.Text = "存储器值：B = " & _lastInput & vbCrLf & Text9.Text
+		_memoryB = Text2.Text
+		Text9.Text = "存储器值：B = " & _memoryB & vbCrLf & Text9.Text
 	End Sub
-	Private Sub Com_b_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles BackspaceButton.MouseDown
-		BackspaceButton.Image = My.Resources.Resources.kuang2
+	Private Sub Com_b_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryBButton.MouseDown
+		MemoryBButton.Image = My.Resources.kuang2
 		
 		If Not Check1.Checked Then
 			Call RecallMemoryB()
@@ -440,11 +440,11 @@ Partial Friend Class CalculatorForm
 			Check1.Checked = False
 		End If
 	End Sub
-	Private Sub Com_b_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackspaceButton.MouseLeave
-		BackspaceButton.Image = My.Resources.Resources.NullImage
+	Private Sub Com_b_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryBButton.MouseLeave
+		MemoryBButton.Image = My.Resources.NullImage
 	End Sub
-	Private Sub Com_b_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles BackspaceButton.MouseMove
-		BackspaceButton.Image = My.Resources.Resources.kuang
+	Private Sub Com_b_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryBButton.MouseMove
+		MemoryBButton.Image = My.Resources.kuang
 		Label8.Text = " 存储器B，快捷键为B，若想存储结果框中的值请先选中↑，快捷键为Shift+B"
 	End Sub
 	''' <summary>
@@ -484,19 +484,16 @@ L0:
 		MsgBox("退格错误！", 48)
 	End Sub
 	Private Sub Com_back_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_back.MouseDown
-		Com_back.Image = My.Resources.Resources.kuang2
+		Com_back.Image = My.Resources.kuang2
 		Call Com_back_Ck()
 	End Sub
 	Private Sub Com_back_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_back.MouseLeave
-		Com_back.Image = My.Resources.Resources.NullImage
+		Com_back.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_back_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_back.MouseMove
-		Com_back.Image = My.Resources.Resources.kuang
+		Com_back.Image = My.Resources.kuang
 		Label8.Text = " 清除结果框中数字的最后一位，快捷键为BackSpace"
 	End Sub
-	''' <summary>
-	''' Memory C is held in ScratchTextB.
-	''' </summary>
 	Private Sub RecallMemoryC()
 		If Option5.Checked Then
 			If shuanshi = True Then
@@ -504,7 +501,7 @@ L0:
 				shuanshi = False
 			End If
 			If Textcl <= 19 Then
-				Text2.Text = ScratchTextB
+				Text2.Text = _memoryC
 				Textcl = 20
 				zhengfu = True
 				dengyu = True
@@ -516,11 +513,11 @@ L0:
 		End If
 	End Sub
 	Private Sub StoreMemoryC()
-		ScratchTextB = Text2.Text
-		Text9.Text = "存储器值：C = " & ScratchTextB & vbCrLf & Text9.Text
+		_memoryC = Text2.Text
+		Text9.Text = "存储器值：C = " & _memoryC & vbCrLf & Text9.Text
 	End Sub
-	Private Sub Com_c_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ClearButton.MouseDown
-		ClearButton.Image = My.Resources.Resources.kuang2
+	Private Sub Com_c_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryCButton.MouseDown
+		MemoryCButton.Image = My.Resources.kuang2
 		
 		If Not Check1.Checked Then
 			Call RecallMemoryC()
@@ -529,48 +526,48 @@ L0:
 			Check1.Checked = False
 		End If
 	End Sub
-	Private Sub Com_c_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearButton.MouseLeave
-		ClearButton.Image = My.Resources.Resources.NullImage
+	Private Sub Com_c_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryCButton.MouseLeave
+		MemoryCButton.Image = My.Resources.NullImage
 	End Sub
-	Private Sub Com_c_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ClearButton.MouseMove
-		ClearButton.Image = My.Resources.Resources.kuang
+	Private Sub Com_c_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryCButton.MouseMove
+		MemoryCButton.Image = My.Resources.kuang
 		Label8.Text = " 存储器C，快捷键为C，若想存储结果框中的值请先选中↑，快捷键为Shift+C"
 	End Sub
 	Private Sub Com_cheng_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_cheng.MouseDown
-		Com_cheng.Image = My.Resources.Resources.kuang2
+		Com_cheng.Image = My.Resources.kuang2
 		Com_cheng_Ck()
 	End Sub
 	Private Sub Com_cheng_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_cheng.MouseLeave
-		Com_cheng.Image = My.Resources.Resources.NullImage
+		Com_cheng.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_cheng_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_cheng.MouseMove
-		Com_cheng.Image = My.Resources.Resources.kuang
+		Com_cheng.Image = My.Resources.kuang
 		Label8.Text = " 乘法运算，快捷键为*"
 	End Sub
 	Private Sub Com_chengfang_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_chengfang.MouseDown
-		Com_chengfang.Image = My.Resources.Resources.kuang2
+		Com_chengfang.Image = My.Resources.kuang2
 		Com_chengfang_Ck()
 	End Sub
 	Private Sub Com_chengfang_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_chengfang.MouseLeave
-		Com_chengfang.Image = My.Resources.Resources.NullImage
+		Com_chengfang.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_chengfang_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_chengfang.MouseMove
-		Com_chengfang.Image = My.Resources.Resources.kuang
+		Com_chengfang.Image = My.Resources.kuang
 		Label8.Text = " 乘方运算，快捷键为^或Y"
 	End Sub
 	Private Sub Com_chu_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DivideButton.MouseDown
-		DivideButton.Image = My.Resources.Resources.kuang2
+		DivideButton.Image = My.Resources.kuang2
 		ApplyDivide()
 	End Sub
 	Private Sub Com_chu_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DivideButton.MouseLeave
-		DivideButton.Image = My.Resources.Resources.NullImage
+		DivideButton.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_chu_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DivideButton.MouseMove
-		DivideButton.Image = My.Resources.Resources.kuang
+		DivideButton.Image = My.Resources.kuang
 		Label8.Text = " 除法运算，快捷键为/"
 	End Sub
 	Private Sub Com_cos_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_cos.MouseDown
-		Com_cos.Image = My.Resources.Resources.kuang2
+		Com_cos.Image = My.Resources.kuang2
 		If Not Check1.Checked Then
 			Call Com_cos_Ck()
 		Else
@@ -579,16 +576,16 @@ L0:
 		End If
 	End Sub
 	Private Sub Com_cos_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Com_cos.MouseLeave
-		Com_cos.Image = My.Resources.Resources.NullImage
+		Com_cos.Image = My.Resources.NullImage
 	End Sub
 	Private Sub Com_cos_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_cos.MouseMove
-		Com_cos.Image = My.Resources.Resources.kuang
+		Com_cos.Image = My.Resources.kuang
 		
 		
 		Label8.Text = " 余弦函数，快捷键为O，若计算双曲余弦请先选中↑"
 	End Sub
-	Private Sub Com_d_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DivideButton2.MouseDown
-		DivideButton2.Image = My.Resources.Resources.DeleteKeyPressedImage
+	Private Sub Com_d_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryDButton.MouseDown
+		MemoryDButton.Image = My.Resources.DmsKeyPressedImage
 		' This button recalls memory D. With the tick box set it stores into D instead, and the
 		' box is then cleared.
 		If Not Check1.Checked Then
@@ -598,15 +595,15 @@ L0:
 			Check1.Checked = False
 		End If
 	End Sub
-	Private Sub Com_d_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DivideButton2.MouseLeave
-		DivideButton2.Image = My.Resources.Resources.NullImage
+	Private Sub Com_d_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryDButton.MouseLeave
+		MemoryDButton.Image = My.Resources.NullImage
 	End Sub
-	Private Sub Com_d_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DivideButton2.MouseMove
-		DivideButton2.Image = My.Resources.Resources.DeleteKeyImage
+	Private Sub Com_d_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryDButton.MouseMove
+		MemoryDButton.Image = My.Resources.DmsKeyImage
 		Label8.Text = " 存储器D，快捷键为D，若想存储结果框中的值请先选中↑，快捷键为Shift+D"
 	End Sub
 	Private Sub Com_daoshu_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles ReciprocalButton.MouseDown
-		ReciprocalButton.Image = My.Resources.Resources.kuang2
+		ReciprocalButton.Image = My.Resources.kuang2
 		ApplyReciprocal()
 	End Sub
 End Class

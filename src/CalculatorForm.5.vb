@@ -21,21 +21,21 @@ Partial Friend Class CalculatorForm
 	''' Every key acts on MouseDown, not on Click. So it fires once on press, for any mouse button,
 	''' before release.
 	''' </summary>
-	Private Sub Com_ddd_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DddButton.MouseDown
-		DddButton.Image = My.Resources.DeleteKeyPressedImage
+	Private Sub Com_ddd_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DegreesToDmsButton.MouseDown
+		DegreesToDmsButton.Image = My.Resources.DmsKeyPressedImage
 		Call ConvertDegreesToDms()
 	End Sub
 	
-	Private Sub Com_ddd_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DddButton.MouseLeave
-		DddButton.Image = My.Resources.NullImage
+	Private Sub Com_ddd_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DegreesToDmsButton.MouseLeave
+		DegreesToDmsButton.Image = My.Resources.NullImage
 	End Sub
 	
 	''' <summary>
-	''' This key uses the DeleteKey image pair instead of kuang/kuang2. Its MouseDown and MouseMove
+	''' This key uses the DmsKey image pair instead of kuang/kuang2. Its MouseDown and MouseMove
 	''' images must stay a matching pair.
 	''' </summary>
-	Private Sub Com_ddd_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DddButton.MouseMove
-		DddButton.Image = My.Resources.DeleteKeyImage
+	Private Sub Com_ddd_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DegreesToDmsButton.MouseMove
+		DegreesToDmsButton.Image = My.Resources.DmsKeyImage
 		Label8.Text = " 将结果框中的数值转换为度/分/秒的形式，快捷键为Shift+M"
 	End Sub
 	
@@ -55,23 +55,23 @@ Partial Friend Class CalculatorForm
 	End Sub
 	
 	
-	Private Sub Com_dms_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DmsButton.MouseDown
-		DmsButton.Image = My.Resources.DeleteKeyPressedImage
+	Private Sub Com_dms_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DmsToDegreesButton.MouseDown
+		DmsToDegreesButton.Image = My.Resources.DmsKeyPressedImage
 		Call ConvertDmsToDegrees()
 	End Sub
 	
-	Private Sub Com_dms_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DmsButton.MouseLeave
-		DmsButton.Image = My.Resources.NullImage
+	Private Sub Com_dms_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DmsToDegreesButton.MouseLeave
+		DmsToDegreesButton.Image = My.Resources.NullImage
 	End Sub
 	
-	Private Sub Com_dms_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DmsButton.MouseMove
-		DmsButton.Image = My.Resources.DeleteKeyImage
+	Private Sub Com_dms_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles DmsToDegreesButton.MouseMove
+		DmsToDegreesButton.Image = My.Resources.DmsKeyImage
 		Label8.Text = " 将度/分/秒值转换为小数形式显示到结果框中，快捷键为M"
 	End Sub
 	
 	
-	Private Sub Com_e_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles EulerNumberButton.MouseDown
-		EulerNumberButton.Image = My.Resources.kuang2
+	Private Sub Com_e_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryEButton.MouseDown
+		MemoryEButton.Image = My.Resources.kuang2
 		' Check1 is a one-shot shift. When it is checked, the key stores the result box into
 		' memory E instead of recalling it. The check is then cleared so the next press recalls
 		' again.
@@ -83,12 +83,12 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	
-	Private Sub Com_e_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EulerNumberButton.MouseLeave
-		EulerNumberButton.Image = My.Resources.NullImage
+	Private Sub Com_e_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryEButton.MouseLeave
+		MemoryEButton.Image = My.Resources.NullImage
 	End Sub
 	
-	Private Sub Com_e_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles EulerNumberButton.MouseMove
-		EulerNumberButton.Image = My.Resources.kuang
+	Private Sub Com_e_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryEButton.MouseMove
+		MemoryEButton.Image = My.Resources.kuang
 		Label8.Text = " 存储器E，快捷键为E，若想存储结果框中的值请先选中↑，快捷键为Shitf+E"
 	End Sub
 	
@@ -124,8 +124,8 @@ Partial Friend Class CalculatorForm
 	End Sub
 	
 	
-	Private Sub Com_f_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FractionButton.MouseDown
-		FractionButton.Image = My.Resources.kuang2
+	Private Sub Com_f_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryFButton.MouseDown
+		MemoryFButton.Image = My.Resources.kuang2
 		' Same one-shot shift as memory E: checked stores into memory F, then Check1 is cleared.
 		If Check1.Checked = False Then
 			Call RecallMemoryF()
@@ -135,12 +135,12 @@ Partial Friend Class CalculatorForm
 		End If
 	End Sub
 	
-	Private Sub Com_f_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles FractionButton.MouseLeave
-		FractionButton.Image = My.Resources.NullImage
+	Private Sub Com_f_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoryFButton.MouseLeave
+		MemoryFButton.Image = My.Resources.NullImage
 	End Sub
 	
-	Private Sub Com_f_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FractionButton.MouseMove
-		FractionButton.Image = My.Resources.kuang
+	Private Sub Com_f_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles MemoryFButton.MouseMove
+		MemoryFButton.Image = My.Resources.kuang
 		Label8.Text = " 存储器F，快捷键为F，若想存储结果框中的值请先选中↑，快捷键为Shift+F"
 	End Sub
 	
@@ -316,7 +316,7 @@ Partial Friend Class CalculatorForm
 	
 	Private Sub Com_ran_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles RandomButton.MouseDown
 		RandomButton.Image = My.Resources.kuang2
-		Call RandomClick()
+		Call InsertRandom()
 	End Sub
 	
 	Private Sub Com_ran_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RandomButton.MouseLeave
@@ -368,7 +368,7 @@ Partial Friend Class CalculatorForm
 	
 	Private Sub Com_sqrt_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles SqrtButton.MouseDown
 		SqrtButton.Image = My.Resources.kuang2
-		Call SquareRootClick()
+		Call ApplySquareRoot()
 	End Sub
 	
 	Private Sub Com_sqrt_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SqrtButton.MouseLeave
@@ -445,20 +445,20 @@ Partial Friend Class CalculatorForm
 	End Sub
 	
 	
-	Private Sub Com_xiao_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles LessThanButton.MouseDown
-		LessThanButton.Image = My.Resources.sumk2
+	Private Sub Com_xiao_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FractionToDecimalButton.MouseDown
+		FractionToDecimalButton.Image = My.Resources.sumk2
 		Call ApplyMixedFraction()
 	End Sub
 	
-	Private Sub Com_xiao_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LessThanButton.MouseLeave
-		LessThanButton.Image = My.Resources.NullImage
+	Private Sub Com_xiao_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles FractionToDecimalButton.MouseLeave
+		FractionToDecimalButton.Image = My.Resources.NullImage
 	End Sub
 	
 	''' <summary>
 	''' This key uses the SumKey image pair for hover and sumk2 for press.
 	''' </summary>
-	Private Sub Com_xiao_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles LessThanButton.MouseMove
-		LessThanButton.Image = My.Resources.SumKeyImage
+	Private Sub Com_xiao_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles FractionToDecimalButton.MouseMove
+		FractionToDecimalButton.Image = My.Resources.SumKeyImage
 		Label8.Text = " 将分数形式转换为小数显示在结果框中"
 	End Sub
 	

@@ -20,7 +20,7 @@ Partial Class CalculatorForm
             ' while the count is 19 or less, so a second recall is ignored until an operator
             ' resets the count.
             If Textcl <= 19 Then
-                Text2.Text = ScratchTextC
+                Text2.Text = _memoryD
                 Textcl = 20
                 zhengfu = True
                 dengyu = True
@@ -34,9 +34,9 @@ Partial Class CalculatorForm
         End If
     End Sub
     Private Sub StoreMemoryD()
-        ScratchTextC = Text2.Text
+        _memoryD = Text2.Text
         ' New history entries go on top, so the log reads newest first.
-        Text9.Text = "存储器值：D = " + ScratchTextC + vbCrLf + Text9.Text
+        Text9.Text = "存储器值：D = " + _memoryD + vbCrLf + Text9.Text
     End Sub
     '存储器E
     Private Sub RecallMemoryE()
@@ -69,7 +69,7 @@ Partial Class CalculatorForm
                 shuanshi = False
             End If
             If Textcl <= 19 Then
-                Text2.Text = _formulaText
+                Text2.Text = _memoryF
                 Textcl = 20
                 zhengfu = True
                 dengyu = True
@@ -81,8 +81,8 @@ Partial Class CalculatorForm
         End If
     End Sub
     Private Sub StoreMemoryF()
-        _formulaText = Text2.Text
-        Text9.Text = "存储器值：F = " + _formulaText + vbCrLf + Text9.Text
+        _memoryF = Text2.Text
+        Text9.Text = "存储器值：F = " + _memoryF + vbCrLf + Text9.Text
     End Sub
 #End Region
 #Region "3元运算函数"

@@ -33,7 +33,7 @@ err:
         MsgBox("平方错误！", 48)
     End Sub
 
-    Private Sub RandomClick()
+    Private Sub InsertRandom()
         ' Textcl 19 or above blocks a second random number, and squaring or closing a bracket
         ' sets 20.
         If Option5.Checked And Textcl < 19 Then
@@ -131,7 +131,7 @@ err:
         End If
     End Sub
 
-    Private Sub SquareRootClick()
+    Private Sub ApplySquareRoot()
         On Error GoTo err
         If Option5.Checked Then
             If shuanshi Then

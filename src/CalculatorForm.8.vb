@@ -74,7 +74,7 @@ Partial Friend Class CalculatorForm
 						Case "8"
 							PressDigit8()
 						Case "9"
-							InsertDigit9()
+							PressDigit9()
 						Case "."
 							Com_dian_Ck()
 						Case "("
@@ -176,7 +176,7 @@ Partial Friend Class CalculatorForm
 							' "rnd" has no parenthesis, so only the two remaining letters are
 							' skipped.
 							If Mid(expression, pos, 3) = "rnd" Then
-								RandomClick()
+								InsertRandom()
 								pos = pos + 2
 							Else
 								MsgBox("无效字符" & Mid(expression, pos, 3))
@@ -265,7 +265,7 @@ Partial Friend Class CalculatorForm
 						Case "8"
 							PressDigit8()
 						Case "9"
-							InsertDigit9()
+							PressDigit9()
 						Case "."
 							Com_dian_Ck()
 						Case "("
@@ -363,7 +363,7 @@ Partial Friend Class CalculatorForm
 							pos = pos + 4
 						Case "r"
 							If Mid(expression, pos, 3) = "rnd" Then
-								RandomClick()
+								InsertRandom()
 								pos = pos + 2
 							Else
 								MsgBox("无效字符" & Mid(expression, pos, 3))

@@ -149,12 +149,12 @@ er_:
 	End Sub
 	Private Sub jsq_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		shuanshi = False
-		ScratchTextA = 0
-		_lastInput = 0
-		ScratchTextB = 0
-		ScratchTextC = 0
+		_memoryA = 0
+		_memoryB = 0
+		_memoryC = 0
+		_memoryD = 0
 		_memoryE = 0
-		_formulaText = 0
+		_memoryF = 0
 		_bracketDepth = 0
 		' Level 0 is the outermost expression. Bracket levels begin at index 1.
 		yunsuanfu1(0) = ""
@@ -204,8 +204,8 @@ er_:
 	End Sub
 	Private Sub Option3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Option3.CheckedChanged
 		If Option3.Checked Then
-			' PercentLabel shows P for permutations. Option8 sets C for combinations.
-			PercentLabel.Text = "P"
+			' PcLabel shows P for permutations. Option8 sets C for combinations.
+			PcLabel.Text = "P"
 		End If
 	End Sub
 	Private Sub Option3_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option3.MouseMove
@@ -379,7 +379,7 @@ er_:
 	End Sub
 	Private Sub Option8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Option8.CheckedChanged
 		If Option8.Checked Then
-			PercentLabel.Text = "C"
+			PcLabel.Text = "C"
 		End If
 	End Sub
 	Private Sub Option8_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option8.MouseMove
@@ -452,11 +452,11 @@ er_:
 	''' <summary>
 	''' Releasing a button restores its hover image.
 	''' </summary>
-	Private Sub Com_c_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ClearButton.MouseUp
-		ClearButton.Image = My.Resources.kuang
+	Private Sub Com_c_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryCButton.MouseUp
+		MemoryCButton.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_0_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DigitZeroButton.MouseUp
-		DigitZeroButton.Image = My.Resources.kuang
+	Private Sub Com_0_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit0Button.MouseUp
+		Digit0Button.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit1Button.MouseUp
 		Digit1Button.Image = My.Resources.kuang
@@ -467,8 +467,8 @@ er_:
 	Private Sub Com_2_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit2Button.MouseUp
 		Digit2Button.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DigitThreeButton.MouseUp
-		DigitThreeButton.Image = My.Resources.kuang
+	Private Sub Com_3_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit3Button.MouseUp
+		Digit3Button.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_4_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit4Button.MouseUp
 		Digit4Button.Image = My.Resources.kuang
@@ -488,8 +488,8 @@ er_:
 	Private Sub Com_9_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Digit9Button.MouseUp
 		Digit9Button.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_a_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EqualsButton.MouseUp
-		EqualsButton.Image = My.Resources.kuang
+	Private Sub Com_a_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryAButton.MouseUp
+		MemoryAButton.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_abs_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_abs.MouseUp
 		Com_abs.Image = My.Resources.kuang
@@ -506,8 +506,8 @@ er_:
 	Private Sub Com_atan_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_atan.MouseUp
 		Com_atan.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_b_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BackspaceButton.MouseUp
-		BackspaceButton.Image = My.Resources.kuang
+	Private Sub Com_b_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryBButton.MouseUp
+		MemoryBButton.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_back_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_back.MouseUp
 		Com_back.Image = My.Resources.kuang
@@ -524,23 +524,23 @@ er_:
 	Private Sub Com_cos_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_cos.MouseUp
 		Com_cos.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_d_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DivideButton2.MouseUp
-		DivideButton2.Image = My.Resources.DeleteKeyImage
+	Private Sub Com_d_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryDButton.MouseUp
+		MemoryDButton.Image = My.Resources.DmsKeyImage
 	End Sub
 	Private Sub Com_daoshu_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ReciprocalButton.MouseUp
 		ReciprocalButton.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_ddd_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DddButton.MouseUp
-		DddButton.Image = My.Resources.DeleteKeyImage
+	Private Sub Com_ddd_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DegreesToDmsButton.MouseUp
+		DegreesToDmsButton.Image = My.Resources.DmsKeyImage
 	End Sub
 	Private Sub Com_dian_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Com_dian.MouseUp
 		Com_dian.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_dms_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DmsButton.MouseUp
-		DmsButton.Image = My.Resources.DeleteKeyImage
+	Private Sub Com_dms_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DmsToDegreesButton.MouseUp
+		DmsToDegreesButton.Image = My.Resources.DmsKeyImage
 	End Sub
-	Private Sub Com_e_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EulerNumberButton.MouseUp
-		EulerNumberButton.Image = My.Resources.kuang
+	Private Sub Com_e_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryEButton.MouseUp
+		MemoryEButton.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_ee_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EButton.MouseUp
 		EButton.Image = My.Resources.kuang
@@ -548,8 +548,8 @@ er_:
 	Private Sub Com_ex_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ExponentialButton.MouseUp
 		ExponentialButton.Image = My.Resources.kuang
 	End Sub
-	Private Sub Com_f_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles FractionButton.MouseUp
-		FractionButton.Image = My.Resources.kuang
+	Private Sub Com_f_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MemoryFButton.MouseUp
+		MemoryFButton.Image = My.Resources.kuang
 	End Sub
 	Private Sub Com_jia_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles AddButton.MouseUp
 		AddButton.Image = My.Resources.kuang

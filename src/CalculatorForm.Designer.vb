@@ -12,17 +12,17 @@ Partial Class CalculatorForm
     Public WithEvents Com_pingfang As System.Windows.Forms.PictureBox
     Public WithEvents Com_kailifang As System.Windows.Forms.PictureBox
     Public WithEvents Com_lifang As System.Windows.Forms.PictureBox
-    Public WithEvents FractionButton As System.Windows.Forms.PictureBox
-    Public WithEvents EulerNumberButton As System.Windows.Forms.PictureBox
-    Public WithEvents DivideButton2 As System.Windows.Forms.PictureBox
-    Public WithEvents ClearButton As System.Windows.Forms.PictureBox
-    Public WithEvents BackspaceButton As System.Windows.Forms.PictureBox
-    Public WithEvents EqualsButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryFButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryEButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryDButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryCButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryBButton As System.Windows.Forms.PictureBox
+    Public WithEvents MemoryAButton As System.Windows.Forms.PictureBox
     Public WithEvents AnswerButton As System.Windows.Forms.PictureBox
     Public WithEvents Com_zhengfu As System.Windows.Forms.PictureBox
     Public WithEvents Com_dian As System.Windows.Forms.PictureBox
-    Public WithEvents DigitZeroButton As System.Windows.Forms.PictureBox
+    Public WithEvents Digit0Button As System.Windows.Forms.PictureBox
     Public WithEvents Com_jian As System.Windows.Forms.PictureBox
     Public WithEvents AddButton As System.Windows.Forms.PictureBox
-    Public WithEvents DigitThreeButton As System.Windows.Forms.PictureBox
+    Public WithEvents Digit3Button As System.Windows.Forms.PictureBox
 End Class

@@ -48,11 +48,11 @@ Partial Friend Class CalculatorForm
     Public WithEvents Text5 As System.Windows.Forms.TextBox
     Public WithEvents Text6 As System.Windows.Forms.TextBox
     Public WithEvents PcButton As System.Windows.Forms.PictureBox
-    Public WithEvents LessThanButton As System.Windows.Forms.PictureBox
-    Friend WithEvents DmsButton As System.Windows.Forms.PictureBox
-    Friend WithEvents DddButton As System.Windows.Forms.PictureBox
+    Public WithEvents FractionToDecimalButton As System.Windows.Forms.PictureBox
+    Friend WithEvents DmsToDegreesButton As System.Windows.Forms.PictureBox
+    Friend WithEvents DegreesToDmsButton As System.Windows.Forms.PictureBox
     Friend WithEvents Line1 As System.Windows.Forms.Label
-    Friend WithEvents PercentLabel As System.Windows.Forms.Label
+    Friend WithEvents PcLabel As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -87,9 +87,9 @@ Partial Friend Class CalculatorForm
     Friend WithEvents HAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Tools As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UnitConversionMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExpressionMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DaysBetweenMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Tshui As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HistoryMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalendarMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveFileD As System.Windows.Forms.SaveFileDialog
     Friend WithEvents file As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FSave As System.Windows.Forms.ToolStripMenuItem
@@ -99,12 +99,12 @@ Partial Friend Class CalculatorForm
     Friend WithEvents Delxx As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Ttongji As System.Windows.Forms.ToolStripMenuItem
 
-    Dim ScratchTextA As String  '利用ScratchTextA取出控件名
-    Dim _lastInput As String
-    Dim ScratchTextB As String
-    Dim ScratchTextC As String
+    Dim _memoryA As String
+    Dim _memoryB As String
+    Dim _memoryC As String
+    Dim _memoryD As String
     Dim _memoryE As String
-    Dim _formulaText As String
+    Dim _memoryF As String
     '————————————————————
     Dim yunsuanfu1(0) As String    '运算符一
     Dim yunsuanfu2(0) As String    '运算符二

@@ -27,10 +27,10 @@ Partial Class Dialog2
         Me.Button1 = New System.Windows.Forms.Button
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.RBday = New System.Windows.Forms.RadioButton
-        Me.WeekdayOption = New System.Windows.Forms.RadioButton
+        Me.RBweek = New System.Windows.Forms.RadioButton
         Me.RBmonth = New System.Windows.Forms.RadioButton
         Me.RBquarter = New System.Windows.Forms.RadioButton
-        Me.YearOption = New System.Windows.Forms.RadioButton
+        Me.RByear = New System.Windows.Forms.RadioButton
         Me.Label1 = New System.Windows.Forms.Label
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
@@ -113,15 +113,15 @@ Partial Class Dialog2
         Me.RBday.Text = "天"
         Me.RBday.UseVisualStyleBackColor = True
         '
-        'WeekdayOption
+        'RBweek
         '
-        Me.WeekdayOption.AutoSize = True
-        Me.WeekdayOption.Location = New System.Drawing.Point(120, 99)
-        Me.WeekdayOption.Name = "WeekdayOption"
-        Me.WeekdayOption.Size = New System.Drawing.Size(35, 16)
-        Me.WeekdayOption.TabIndex = 9
-        Me.WeekdayOption.Text = "周"
-        Me.WeekdayOption.UseVisualStyleBackColor = True
+        Me.RBweek.AutoSize = True
+        Me.RBweek.Location = New System.Drawing.Point(120, 99)
+        Me.RBweek.Name = "RBweek"
+        Me.RBweek.Size = New System.Drawing.Size(35, 16)
+        Me.RBweek.TabIndex = 9
+        Me.RBweek.Text = "周"
+        Me.RBweek.UseVisualStyleBackColor = True
         '
         'RBmonth
         '
@@ -143,15 +143,15 @@ Partial Class Dialog2
         Me.RBquarter.Text = "季度"
         Me.RBquarter.UseVisualStyleBackColor = True
         '
-        'YearOption
+        'RByear
         '
-        Me.YearOption.AutoSize = True
-        Me.YearOption.Location = New System.Drawing.Point(152, 121)
-        Me.YearOption.Name = "YearOption"
-        Me.YearOption.Size = New System.Drawing.Size(35, 16)
-        Me.YearOption.TabIndex = 12
-        Me.YearOption.Text = "年"
-        Me.YearOption.UseVisualStyleBackColor = True
+        Me.RByear.AutoSize = True
+        Me.RByear.Location = New System.Drawing.Point(152, 121)
+        Me.RByear.Name = "RByear"
+        Me.RByear.Size = New System.Drawing.Size(35, 16)
+        Me.RByear.TabIndex = 12
+        Me.RByear.Text = "年"
+        Me.RByear.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -170,10 +170,10 @@ Partial Class Dialog2
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(271, 190)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.YearOption)
+        Me.Controls.Add(Me.RByear)
         Me.Controls.Add(Me.RBquarter)
         Me.Controls.Add(Me.RBmonth)
-        Me.Controls.Add(Me.WeekdayOption)
+        Me.Controls.Add(Me.RBweek)
         Me.Controls.Add(Me.RBday)
         Me.Controls.Add(Me.TextBox1)
         Me.Controls.Add(Me.Button1)
@@ -200,10 +200,10 @@ Partial Class Dialog2
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents RBday As System.Windows.Forms.RadioButton
-    Friend WithEvents WeekdayOption As System.Windows.Forms.RadioButton
+    Friend WithEvents RBweek As System.Windows.Forms.RadioButton
     Friend WithEvents RBmonth As System.Windows.Forms.RadioButton
     Friend WithEvents RBquarter As System.Windows.Forms.RadioButton
-    Friend WithEvents YearOption As System.Windows.Forms.RadioButton
+    Friend WithEvents RByear As System.Windows.Forms.RadioButton
     Friend WithEvents Label1 As System.Windows.Forms.Label
 
 End Class

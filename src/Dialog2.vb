@@ -47,12 +47,12 @@ Public Class Dialog2
         datei = "q"
     End Sub
 
-    Private Sub WeekdayOption_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeekdayOption.CheckedChanged
+    Private Sub RBweek_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBweek.CheckedChanged
         Label1.Text = "周"
         datei = "w"
     End Sub
 
-    Private Sub YearOption_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YearOption.CheckedChanged
+    Private Sub RByear_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RByear.CheckedChanged
         Label1.Text = "年"
         datei = "yyyy"
     End Sub

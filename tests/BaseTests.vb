@@ -8,7 +8,7 @@ Public Class BaseTests
         Assert.Equal("FF", Form.Text2.Text)
         Assert.StartsWith("255(十进制) = FF(十六进制)", Form.Text9.Text)
         Form.Option5.Checked = True
-        Press(Form.Img_Ce, Form.Digit1Button, Form.DigitZeroButton, Form.Digit7Button, Form.DigitThreeButton, Form.Digit7Button,
+        Press(Form.Img_Ce, Form.Digit1Button, Form.Digit0Button, Form.Digit7Button, Form.Digit3Button, Form.Digit7Button,
               Form.Digit4Button, Form.Digit1Button, Form.Digit8Button, Form.Digit2Button, Form.Digit4Button)
         Assert.Equal("二进制转换错误！", MessageOf(Sub() Form.Option7.Checked = True))
         Form.Option4.Checked = True
@@ -17,7 +17,7 @@ Public Class BaseTests
 
     <Fact>
     Public Sub EachBaseConvertsToEachOther()
-        Press(Form.Digit1Button, Form.DigitZeroButton)
+        Press(Form.Digit1Button, Form.Digit0Button)
         Form.Option7.Checked = True
         Assert.Equal("1010", Form.Text2.Text)
         Form.Option4.Checked = True
@@ -41,13 +41,13 @@ Public Class BaseTests
     <Fact>
     Public Sub DigitsOutsideTheBaseAreRefused()
         Form.Option7.Checked = True
-        Press(Form.Digit1Button, Form.Digit2Button, Form.Digit9Button, Form.DigitZeroButton)
+        Press(Form.Digit1Button, Form.Digit2Button, Form.Digit9Button, Form.Digit0Button)
         Assert.Equal("10", Form.Text2.Text)
         Form.Option6.Checked = True
         Press(Form.Digit7Button, Form.Digit8Button)
         Assert.Equal("27", Form.Text2.Text)
         Form.Option4.Checked = True
-        Press(Form.EqualsButton, Form.Digit9Button)
+        Press(Form.MemoryAButton, Form.Digit9Button)
         Assert.Equal("17A9", Form.Text2.Text)
     End Sub
 End Class

@@ -49,7 +49,7 @@ Public Class DialogRuleTests
             d.DateTimePicker1.Value = #12/31/2023#
             d.DateTimePicker2.Value = #1/1/2024#
             Dim counts As New List(Of String)
-            For Each unit In {d.RBday, d.WeekdayOption, d.RBmonth, d.RBquarter, d.YearOption}
+            For Each unit In {d.RBday, d.RBweek, d.RBmonth, d.RBquarter, d.RByear}
                 unit.Checked = True
                 d.Button1.PerformClick()
                 counts.Add(d.TextBox1.Text & d.Label1.Text)

@@ -21,7 +21,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub DaysBetweenDates()
-        Through(Of Dialog2)(Form.ExpressionMenu,
+        Through(Of Dialog2)(Form.DaysBetweenMenu,
                             Sub(d)
                                 d.DateTimePicker1.Value = #1/31/2024#
                                 d.DateTimePicker2.Value = #3/1/2024#
@@ -34,7 +34,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub DaysBetweenDatesAreNotWrittenOnceADateChanges()
-        Through(Of Dialog2)(Form.ExpressionMenu,
+        Through(Of Dialog2)(Form.DaysBetweenMenu,
                             Sub(d)
                                 d.DateTimePicker1.Value = #12/15/2026#
                                 d.DateTimePicker2.Value = #12/25/2026#
@@ -59,7 +59,7 @@ Public Class DialogTests
 
     <Fact>
     Public Sub SolarToLunar()
-        Through(Of Dialog4)(Form.HistoryMenu,
+        Through(Of Dialog4)(Form.CalendarMenu,
                             Sub(d)
                                 d.YearComboBox.Text = "2024" : d.CBMonth.Text = "2" : d.CBday.Text = "10"
                                 d.Button1.PerformClick()

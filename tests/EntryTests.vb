@@ -3,7 +3,7 @@ Public Class EntryTests
 
     <Fact>
     Public Sub BackspaceClearEntryAndClearAll()
-        Press(Form.Digit1Button, Form.AddButton, Form.Digit2Button, Form.DigitThreeButton, Form.Com_back)
+        Press(Form.Digit1Button, Form.AddButton, Form.Digit2Button, Form.Digit3Button, Form.Com_back)
         Assert.Equal("2", Form.Text2.Text)
         Press(Form.Com_back)
         Assert.Equal("0", Form.Text2.Text)
@@ -20,7 +20,7 @@ Public Class EntryTests
 
     <Fact>
     Public Sub BackspaceTakesAWholeExponentMark()
-        Press(Form.Digit2Button, Form.PictureSecond)
+        Press(Form.Digit2Button, Form.ScientificExponentButton)
         Assert.Equal("2E+", Form.Text2.Text)
         Press(Form.Com_back, Form.Digit5Button)
         Assert.Equal("25", Form.Text2.Text)
@@ -30,12 +30,12 @@ Public Class EntryTests
     Public Sub TickedMemoryKeysStoreAndPlainOnesRecall()
         Press(Form.Digit4Button, Form.Digit2Button)
         Form.Check1.Checked = True
-        Press(Form.EqualsButton)
+        Press(Form.MemoryAButton)
         Assert.False(Form.Check1.Checked)
         Assert.StartsWith("存储器值：A = 42", Form.Text9.Text)
         Press(Form.Img_Ce, Form.Digit7Button)
         Type(Keys.Shift Or Keys.F)
-        Press(Form.AddButton, Form.EqualsButton, Form.AddButton, Form.FractionButton, Form.Comdeng)
+        Press(Form.AddButton, Form.MemoryAButton, Form.AddButton, Form.MemoryFButton, Form.Comdeng)
         Assert.Equal("7+42+7", Form.Text1.Text)
         Assert.Equal("56", Form.Text2.Text)
         Press(Form.AnswerButton, Form.Com_cheng, Form.Digit2Button, Form.Comdeng)

@@ -6,7 +6,7 @@ Public Class MenuTests
     <Fact>
     Public Sub EditMenuCopiesPastesShowsAndClears()
         Assert.False(Form.Copys.Enabled)
-        Press(Form.Digit1Button, Form.Digit2Button, Form.AddButton, Form.DigitThreeButton, Form.Comdeng)
+        Press(Form.Digit1Button, Form.Digit2Button, Form.AddButton, Form.Digit3Button, Form.Comdeng)
         Form.Copys.PerformClick()
         Form.Text1.Text = ""
         Form.Pastes.PerformClick()
@@ -21,7 +21,7 @@ Public Class MenuTests
         Assert.Equal("7", Form.Text2.Text)
         Assert.StartsWith("(1)12+3" & vbLf & "(2)" & vbLf, MessageOf(Sub() Form.Views.PerformClick()))
         Form.Check1.Checked = True
-        Press(Form.BackspaceButton)
+        Press(Form.MemoryBButton)
         Assert.Contains("B=7 ", MessageOf(Sub() Form.ViewAll.PerformClick()))
         Form.Delxx.PerformClick()
         Assert.Equal("", Form.Text9.Text)

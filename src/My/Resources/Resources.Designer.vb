@@ -58,14 +58,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property DeleteKeyImage() As System.Drawing.Bitmap
+        Friend ReadOnly Property DmsKeyImage() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("dk", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
 
-        Friend ReadOnly Property DeleteKeyPressedImage() As System.Drawing.Bitmap
+        Friend ReadOnly Property DmsKeyPressedImage() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("dk2", resourceCulture)
                 Return CType(obj, System.Drawing.Bitmap)
