@@ -64,7 +64,7 @@ Partial Friend Class CalculatorForm
 		Text9.Text = "分数：" & t & Text13.Text & "分之" & Text12.Text & " = " & Text2.Text & vbNewLine & Text9.Text
 		Exit Sub
 er_: 
-		MsgBox("分数转换错误！", 48 + 0)
+		MsgBox("分数转换错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Com_zhengfu_Ck()
 		On Error GoTo er_
@@ -80,7 +80,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("正负号错误！", 48 + 0)
+		MsgBox("正负号错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Comdeng_Ck()
 		On Error GoTo er_
@@ -145,7 +145,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("求解错误！", 48 + 0)
+		MsgBox("求解错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub jsq_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		shuanshi = False
@@ -252,7 +252,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("十六进制转换错误！", 48 + 0)
+		MsgBox("十六进制转换错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Option4_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option4.MouseMove
 		Label8.Text = " 将当前数字转换为十六进制值，快捷键为F5"
@@ -290,7 +290,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("十进制转换错误！", 48 + 0)
+		MsgBox("十进制转换错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Option5_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option5.MouseMove
 		Label8.Text = " 将当前数字转换为十进制值，快捷键为F6"
@@ -328,7 +328,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("八进制转换错误！", 48 + 0)
+		MsgBox("八进制转换错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Option6_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option6.MouseMove
 		Label8.Text = " 将当前数字转换为八进制值，快捷键为F7"
@@ -372,7 +372,7 @@ er_:
 		End If
 		Exit Sub
 er_: 
-		MsgBox("二进制转换错误！", 48 + 0)
+		MsgBox("二进制转换错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Option7_MouseMove(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Option7.MouseMove
 		Label8.Text = " 将当前数字转换为二进制值，快捷键为F8"

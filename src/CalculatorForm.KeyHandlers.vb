@@ -612,7 +612,7 @@ Partial Friend Class CalculatorForm
 		
 Err1: 
 		' 48 + 0 is an exclamation icon with an OK button only.
-		MsgBox("乘法错误！", 48 + 0)
+		MsgBox("乘法错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Private Sub Com_chengfang_Ck()
@@ -652,7 +652,7 @@ Err1:
 		Exit Sub
 		
 Err1: 
-		MsgBox("乘方错误！", 48 + 0)
+		MsgBox("乘方错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Private Sub ApplyDivide()
@@ -692,7 +692,7 @@ Err1:
 		Exit Sub
 		
 Err1: 
-		MsgBox("除法错误！", 48 + 0)
+		MsgBox("除法错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	
 	Private Sub ApplyModulo()
@@ -732,6 +732,6 @@ Err1:
 		Exit Sub
 		
 Err1: 
-		MsgBox("取模错误！", 48 + 0)
+		MsgBox("取模错误！", MsgBoxStyle.Exclamation)
 	End Sub
 End Class

@@ -481,7 +481,7 @@ Partial Friend Class CalculatorForm
 ' A negative length passed to Strings.Left, from an empty entry or an empty exponent text, raises
 ' an error and lands here. The entry is then left as it was.
 L0: 
-		MsgBox("退格错误！", 48)
+		MsgBox("退格错误！", MsgBoxStyle.Exclamation)
 	End Sub
 	Private Sub Com_back_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Com_back.MouseDown
 		Com_back.Image = My.Resources.kuang2

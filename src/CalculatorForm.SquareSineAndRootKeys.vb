@@ -30,7 +30,7 @@ Partial Class CalculatorForm
         End If
         Exit Sub
 err:
-        MsgBox("平方错误！", 48)
+        MsgBox("平方错误！", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub InsertRandom()
@@ -85,7 +85,7 @@ err:
         End If
         Exit Sub
 err:
-        MsgBox("括号错误！", 48)
+        MsgBox("括号错误！", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub Com_sin_Ck()
@@ -156,6 +156,6 @@ err:
         End If
         Exit Sub
 err:
-        MsgBox("开方错误！", 48)
+        MsgBox("开方错误！", MsgBoxStyle.Exclamation)
     End Sub
 End Class

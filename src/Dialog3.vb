@@ -53,7 +53,7 @@ Public Class Dialog3
         ' back to True.
         bian = False
         Exit Sub
-L0:     MsgBox("请填入纯数字！", 48)
+L0:     MsgBox("请填入纯数字！", MsgBoxStyle.Exclamation)
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
