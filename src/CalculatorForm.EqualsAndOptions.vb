@@ -89,8 +89,8 @@ er_:
 				' A formula ending in ")" already shows its last operand. Otherwise the pending
 				' function text or the current value is appended first.
 				If Strings.Right(Text1.Text, 1) <> ")" Then
-					If _functionName <> "" Then
-						Text1.Text = Text1.Text & _functionName
+					If _operandSymbol <> "" Then
+						Text1.Text = Text1.Text & _operandSymbol
 					Else
 						' Negative operands are wrapped in parentheses so the formula reads, for
 						' example, 3-(-2) rather than 3--2.
@@ -121,7 +121,7 @@ er_:
 				' its post-result state.
 				Answer = Text2.Text
 				shuanshi = True
-				_functionName = ""
+				_operandSymbol = ""
 				dengyu = False
 				_exponentEntered = False
 				_exponentText = ""
@@ -169,7 +169,7 @@ er_:
 		dengyu = True
 		_baseIndex = 0
 		Answer = 0
-		_functionName = ""
+		_operandSymbol = ""
 		Frame3.Visible = True
 		Frame4.Visible = False
 		' History recording is on by default. Comdeng_Ck shifts entries only while HasHistory is
@@ -222,9 +222,9 @@ er_:
 			' octal and 7 for binary. It is updated only after the conversion succeeds.
 			If _baseIndex = 4 Then
 				' The &H prefix makes the later numeric conversion read the digits as hexadecimal.
-				NumberBase = "&H" & Text2.Text
+				_decimalValue = "&H" & Text2.Text
 			ElseIf _baseIndex = 6 Then 
-				NumberBase = "&O" & Text2.Text
+				_decimalValue = "&O" & Text2.Text
 				y = y & "(八进制)"
 			ElseIf _baseIndex = 7 Then 
 				' Parse binary from the rightmost character, weighting each position by 2^e1. For
@@ -232,10 +232,10 @@ er_:
 				' the character just read.
 				l = Len(Text2.Text) - 1
 				st2 = Text2.Text
-				NumberBase = 0
+				_decimalValue = 0
 				For e1 = 0 To l
 					t = Strings.Right(st2, 1)
-					If t = "1" Then NumberBase = NumberBase + (2 ^ (e1))
+					If t = "1" Then _decimalValue = _decimalValue + (2 ^ (e1))
 					st2 = Strings.Left(st2, l - e1)
 				Next 
 				y = y & "(二进制)"
@@ -243,10 +243,10 @@ er_:
 				' A decimal source goes through Abs(Val(...)), so a minus sign is discarded before
 				' the conversion.
 				Text2.Text = Math.Abs(Val(Text2.Text))
-				NumberBase = Text2.Text
+				_decimalValue = Text2.Text
 				y = Text2.Text & "(十进制)"
 			End If
-			Text2.Text = Hex(NumberBase)
+			Text2.Text = Hex(_decimalValue)
 			_baseIndex = 4
 			Text9.Text = y & " = " & Text2.Text & "(十六进制)" & vbNewLine & Text9.Text
 		End If
@@ -265,23 +265,23 @@ er_:
 		If Option5.Checked Then
 			y = Text2.Text
 			If _baseIndex = 4 Then
-				NumberBase = "&H" & Text2.Text
+				_decimalValue = "&H" & Text2.Text
 				y = y & "(十六进制)"
 			ElseIf _baseIndex = 6 Then 
-				NumberBase = "&O" & Text2.Text
+				_decimalValue = "&O" & Text2.Text
 				y = y & "(八进制)"
 			ElseIf _baseIndex = 7 Then 
 				l = Len(Text2.Text) - 1
 				st2 = Text2.Text
-				NumberBase = 0
+				_decimalValue = 0
 				For e1 = 0 To l
 					t = Strings.Right(st2, 1)
-					If t = "1" Then NumberBase = NumberBase + (2 ^ (e1))
+					If t = "1" Then _decimalValue = _decimalValue + (2 ^ (e1))
 					st2 = Strings.Left(st2, l - e1)
 				Next 
 				y = y & "(二进制)"
 			End If
-			Text2.Text = NumberBase
+			Text2.Text = _decimalValue
 			_baseIndex = 0
 			' A zero result is converted but not written to the history box.
 			If Text2.Text <> 0 Then
@@ -303,26 +303,26 @@ er_:
 		If Option6.Checked Then
 			y = Text2.Text
 			If _baseIndex = 4 Then
-				NumberBase = "&H" & Text2.Text
+				_decimalValue = "&H" & Text2.Text
 				y = y & "(十六进制)"
 			ElseIf _baseIndex = 6 Then 
-				NumberBase = "&O" & Text2.Text
+				_decimalValue = "&O" & Text2.Text
 			ElseIf _baseIndex = 7 Then 
 				l = Len(Text2.Text) - 1
 				st2 = Text2.Text
-				NumberBase = 0
+				_decimalValue = 0
 				For e1 = 0 To l
 					t = Strings.Right(st2, 1)
-					If t = "1" Then NumberBase = NumberBase + (2 ^ (e1))
+					If t = "1" Then _decimalValue = _decimalValue + (2 ^ (e1))
 					st2 = Strings.Left(st2, l - e1)
 				Next 
 				y = y & "(二进制)"
 			ElseIf _baseIndex = 0 Then 
 				Text2.Text = Math.Abs(Val(Text2.Text))
-				NumberBase = Text2.Text
+				_decimalValue = Text2.Text
 				y = Text2.Text & "(十进制)"
 			End If
-			Text2.Text = Oct(NumberBase)
+			Text2.Text = Oct(_decimalValue)
 			_baseIndex = 6
 			Text9.Text = y & " = " & Text2.Text & "(八进制)" & vbNewLine & Text9.Text
 		End If
@@ -340,20 +340,20 @@ er_:
 		y = Text2.Text
 		If Option7.Checked Then
 			If _baseIndex = 4 Then
-				NumberBase = "&H" & Text2.Text
+				_decimalValue = "&H" & Text2.Text
 				y = y & "(十六进制)"
 			ElseIf _baseIndex = 6 Then 
-				NumberBase = "&O" & Text2.Text
+				_decimalValue = "&O" & Text2.Text
 				y = y & "(八进制)"
 			ElseIf _baseIndex = 0 Then 
 				Text2.Text = Math.Abs(Val(Text2.Text))
-				NumberBase = Text2.Text
+				_decimalValue = Text2.Text
 				y = Text2.Text & "(十进制)"
 			End If
 			' j is an Integer, so only values below 2^30 are converted here. Larger values raise
 			' an overflow, which is reported like the other conversions' errors.
-			If NumberBase < 2 ^ 30 Then
-				j = Math.Round(NumberBase)
+			If _decimalValue < 2 ^ 30 Then
+				j = Math.Round(_decimalValue)
 				Text2.Text = ""
 				' Repeated division by 2, with each remainder prepended. For example, 6 gives 0,
 				' then 1, then 1, which builds "110".

@@ -107,7 +107,7 @@ Partial Class CalculatorForm
             yunsuanshu1(_bracketDepth) = 0
             yunsuanshu2(_bracketDepth) = 1
             yunsuanshu3(_bracketDepth) = 1
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -126,8 +126,8 @@ Partial Class CalculatorForm
             ' operator is added.
             If (Microsoft.VisualBasic.Right(Text1.Text, 1) = ")") Then
                 Text1.Text = Text1.Text + "+"
-            ElseIf _functionName <> "" Then
-                Text1.Text = Text1.Text + _functionName + "+"
+            ElseIf _operandSymbol <> "" Then
+                Text1.Text = Text1.Text + _operandSymbol + "+"
             Else
                 ' The display text is converted to a number for this test. Negative operands are
                 ' bracketed so the line reads 3+(-2) and not 3+-2.
@@ -142,7 +142,7 @@ Partial Class CalculatorForm
             clear = True
             zhengfu = False
             Textcl = 0
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -161,8 +161,8 @@ Partial Class CalculatorForm
             End If
             If (Microsoft.VisualBasic.Right(Text1.Text, 1) = ")") Then
                 Text1.Text = Text1.Text + "-"
-            ElseIf _functionName <> "" Then
-                Text1.Text = Text1.Text + _functionName + "-"
+            ElseIf _operandSymbol <> "" Then
+                Text1.Text = Text1.Text + _operandSymbol + "-"
             Else
                 If Text2.Text < 0 Then
                     Text1.Text = Text1.Text + "(" + Text2.Text + ")-"
@@ -174,7 +174,7 @@ Partial Class CalculatorForm
             clear = True
             zhengfu = False
             Textcl = 0
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -219,8 +219,8 @@ Partial Class CalculatorForm
                 Text1.Text = ""
                 shuanshi = False
             End If
-            If _functionName <> "" Then
-                Text1.Text = Text1.Text + "(1/" + _functionName + ")"
+            If _operandSymbol <> "" Then
+                Text1.Text = Text1.Text + "(1/" + _operandSymbol + ")"
             Else
                 Text1.Text = Text1.Text + "(1/" + Text2.Text + ")"
             End If
@@ -229,7 +229,7 @@ Partial Class CalculatorForm
             Text2.Text = 1 / Text2.Text
             Textcl = 20
             zhengfu = False
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -248,8 +248,8 @@ Partial Class CalculatorForm
                 shuanshi = False
             End If
             If Text2.Text >= 0 Then
-                If _functionName <> "" Then
-                    Text1.Text = Text1.Text + _functionName + "^(1/3)"
+                If _operandSymbol <> "" Then
+                    Text1.Text = Text1.Text + _operandSymbol + "^(1/3)"
                 Else
                     Text1.Text = Text1.Text + Text2.Text + "^(1/3)"
                 End If
@@ -265,7 +265,7 @@ Partial Class CalculatorForm
             ' A single space is non-empty, so the next operator key appends the space and its
             ' operator instead of repeating the value this key already wrote into the formula
             ' line.
-            _functionName = " "
+            _operandSymbol = " "
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -283,15 +283,15 @@ Partial Class CalculatorForm
                 Text1.Text = ""
                 shuanshi = False
             End If
-            If _functionName <> "" Then
-                Text1.Text = Text1.Text + _functionName + "^3"
+            If _operandSymbol <> "" Then
+                Text1.Text = Text1.Text + _operandSymbol + "^3"
             Else
                 Text1.Text = Text1.Text + Text2.Text + "^3"
             End If
             Textcl = 20
             Text2.Text = Math.Pow(Text2.Text, 3)
             zhengfu = False
-            _functionName = " "
+            _operandSymbol = " "
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -321,7 +321,7 @@ Partial Class CalculatorForm
                     Text2.Text = Jiecheng(Textin)
                     zhengfu = False
                     Textcl = 20
-                    _functionName = " "
+                    _operandSymbol = " "
                 End If
             Else
                 ' Out-of-range or fractional input resets the display to 0 before the message.
@@ -510,7 +510,7 @@ Partial Class CalculatorForm
             clear = True
             zhengfu = False
             Textcl = 0
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -528,7 +528,7 @@ Partial Class CalculatorForm
             End If
             ' The symbol is kept so a following operator writes π into the formula line rather
             ' than its digits.
-            _functionName = "π"
+            _operandSymbol = "π"
             Textcl = 20
             Text2.Text = Math.PI
             zhengfu = False
@@ -545,7 +545,7 @@ Partial Class CalculatorForm
                 Text1.Text = ""
                 shuanshi = False
             End If
-            _functionName = "e"
+            _operandSymbol = "e"
             Textcl = 20
             Text2.Text = Math.E
             zhengfu = False

@@ -425,7 +425,7 @@ Partial Friend Class CalculatorForm
 	Private Sub Com_undo_Ck()
 		Text2.Text = "0" '结果（2）
 		Textcl = 0 '显示数值清零
-		_functionName = "" '清除最近运算符
+		_operandSymbol = "" '清除最近运算符
 		_exponentEntered = False '清除二级运算符
 		_exponentText = "" '清除二级运算符
 	End Sub
@@ -545,11 +545,11 @@ Partial Friend Class CalculatorForm
 		clear = False '可计算
 		_bracketDepth = 0
 		Textcl = 0
-		NumberBase = 0
-		' A full clear leaves HasHistory True and NumberBase 0. Any code that reads these after a
+		_decimalValue = 0
+		' A full clear leaves HasHistory True and _decimalValue 0. Any code that reads these after a
 		' clear sees those values.
 		HasHistory = True
-		_functionName = "" '清除最近运算符
+		_operandSymbol = "" '清除最近运算符
 		dengyu = True '进入计算
 		_exponentEntered = False '清除二级运算符
 		_exponentText = "" '清除二级运算符
@@ -583,8 +583,8 @@ Partial Friend Class CalculatorForm
 			
 			If Microsoft.VisualBasic.Right(Text1.Text, 1) = ")" Then
 				Text1.Text = Text1.Text & "*"
-			ElseIf _functionName <> "" Then
-				Text1.Text = Text1.Text & _functionName & "*"
+			ElseIf _operandSymbol <> "" Then
+				Text1.Text = Text1.Text & _operandSymbol & "*"
 			ElseIf Text2.Text < 0 Then
 				' A negative operand is bracketed so the expression stays readable. For example, 2
 				' then -3 gives "2*(-3)*" and not "2*-3*".
@@ -602,7 +602,7 @@ Partial Friend Class CalculatorForm
 			clear = True
 			zhengfu = False
 			Textcl = 0 '显示数值清零
-			_functionName = "" '清除最近运算符
+			_operandSymbol = "" '清除最近运算符
 			dengyu = True '进入计算
 			_exponentEntered = False '清除二级运算符
 			_exponentText = "" '清除二级运算符
@@ -629,8 +629,8 @@ Err1:
 			
 			If Microsoft.VisualBasic.Right(Text1.Text, 1) = ")" Then
 				Text1.Text = Text1.Text & "^"
-			ElseIf _functionName <> "" Then
-				Text1.Text = Text1.Text & _functionName & "^"
+			ElseIf _operandSymbol <> "" Then
+				Text1.Text = Text1.Text & _operandSymbol & "^"
 			ElseIf Text2.Text < 0 Then
 				Text1.Text = Text1.Text & "(" & Text2.Text & ")" & "^"
 			Else
@@ -643,7 +643,7 @@ Err1:
 			clear = True
 			zhengfu = False
 			Textcl = 0 '显示数值清零
-			_functionName = "" '清除最近运算符
+			_operandSymbol = "" '清除最近运算符
 			dengyu = True '进入计算
 			_exponentEntered = False '清除二级运算符
 			_exponentText = "" '清除二级运算符
@@ -669,8 +669,8 @@ Err1:
 			
 			If Microsoft.VisualBasic.Right(Text1.Text, 1) = ")" Then
 				Text1.Text = Text1.Text & "/"
-			ElseIf _functionName <> "" Then
-				Text1.Text = Text1.Text & _functionName & "/"
+			ElseIf _operandSymbol <> "" Then
+				Text1.Text = Text1.Text & _operandSymbol & "/"
 			ElseIf Text2.Text < 0 Then
 				Text1.Text = Text1.Text & "(" & Text2.Text & ")" & "/"
 			Else
@@ -683,7 +683,7 @@ Err1:
 			clear = True
 			zhengfu = False
 			Textcl = 0 '显示数值清零
-			_functionName = "" '清除最近运算符
+			_operandSymbol = "" '清除最近运算符
 			dengyu = True '进入计算
 			_exponentEntered = False '清除二级运算符
 			_exponentText = "" '清除二级运算符
@@ -709,8 +709,8 @@ Err1:
 			
 			If Microsoft.VisualBasic.Right(Text1.Text, 1) = ")" Then
 				Text1.Text = Text1.Text & "\"
-			ElseIf _functionName <> "" Then
-				Text1.Text = Text1.Text & _functionName & "\"
+			ElseIf _operandSymbol <> "" Then
+				Text1.Text = Text1.Text & _operandSymbol & "\"
 			ElseIf Text2.Text < 0 Then
 				Text1.Text = Text1.Text & "(" & Text2.Text & ")" & "\"
 			Else
@@ -723,7 +723,7 @@ Err1:
 			clear = True
 			zhengfu = False
 			Textcl = 0 '显示数值清零
-			_functionName = "" '清除最近运算符
+			_operandSymbol = "" '清除最近运算符
 			dengyu = True '进入计算
 			_exponentEntered = False '清除二级运算符
 			_exponentText = "" '清除二级运算符

@@ -409,7 +409,7 @@ l:
             clear = True
             zhengfu = False
             Textcl = 0
-            _functionName = ""
+            _operandSymbol = ""
             dengyu = True
             _exponentEntered = False
             _exponentText = ""

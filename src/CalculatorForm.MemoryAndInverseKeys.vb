@@ -473,7 +473,7 @@ Partial Friend Class CalculatorForm
 		' digit entry.
 		If Text2.Text = "" Then Text2.Text = "0"
 		
-		_functionName = ""
+		_operandSymbol = ""
 		' Textcl is recomputed so the length cap allows digits again after a deletion, including
 		' after a recall set it to 20.
 		Textcl = Len(Text2.Text)

@@ -10,8 +10,8 @@ Partial Class CalculatorForm
                 Text1.Text = ""
                 shuanshi = False
             End If
-            If _functionName <> "" Then
-                Text1.Text = Text1.Text & (_functionName & "^2")
+            If _operandSymbol <> "" Then
+                Text1.Text = Text1.Text & (_operandSymbol & "^2")
             Else
                 Text1.Text = Text1.Text & (Text2.Text & "^2")
             End If
@@ -20,9 +20,9 @@ Partial Class CalculatorForm
             ' convert jumps to err.
             Text2.Text = Text2.Text ^ 2
             zhengfu = False
-            ' A non-empty _functionName makes the next square or root append it instead of
+            ' A non-empty _operandSymbol makes the next square or root append it instead of
             ' repeating Text2.
-            _functionName = " "
+            _operandSymbol = " "
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -54,7 +54,7 @@ err:
         On Error GoTo err
         ' With no open bracket, a closing bracket is ignored.
         If _bracketDepth > 0 And Option5.Checked = True Then
-            If _functionName = "" Then
+            If _operandSymbol = "" Then
                 ' A negative value is wrapped in brackets, so -3 is written as "(-3))".
                 If Text2.Text < 0 Then
                     Text1.Text = Text1.Text & ("(" & Text2.Text & "))")
@@ -62,10 +62,10 @@ err:
                     Text1.Text = Text1.Text & (Text2.Text & ")")
                 End If
             Else
-                If _functionName = ")" Then
+                If _operandSymbol = ")" Then
                     Text1.Text = Text1.Text & ")"
                 Else
-                    Text1.Text = Text1.Text & (_functionName & ")")
+                    Text1.Text = Text1.Text & (_operandSymbol & ")")
                 End If
             End If
             yunsuan("", Text2.Text)
@@ -77,7 +77,7 @@ err:
             zhengfu = False
             _bracketDepth = _bracketDepth - 1
             Textcl = 20
-            _functionName = ")"
+            _operandSymbol = ")"
             dengyu = True
             _exponentEntered = False
             _exponentText = ""
@@ -138,8 +138,8 @@ err:
                 Text1.Text = ""
                 shuanshi = False
             End If
-            If _functionName <> "" Then
-                Text1.Text = Text1.Text & (_functionName & "^(1/2)")
+            If _operandSymbol <> "" Then
+                Text1.Text = Text1.Text & (_operandSymbol & "^(1/2)")
             Else
                 Text1.Text = Text1.Text & (Text2.Text & "^(1/2)")
             End If
@@ -148,7 +148,7 @@ err:
             Text2.Text = Text2.Text ^ 0.5
             Textcl = 20
             zhengfu = False
-            _functionName = " "
+            _operandSymbol = " "
             dengyu = True
             _exponentEntered = False
             _exponentText = ""

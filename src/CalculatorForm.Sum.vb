@@ -24,7 +24,7 @@ Partial Friend Class CalculatorForm
 		clear = False
 		_bracketDepth = 0
 		Textcl = 0
-		NumberBase = 0
+		_decimalValue = 0
 		HasHistory = False
 		Dim expression As String = Text1.Text
 		' Both range ends are rounded to whole numbers and written back. Every later comparison,

@@ -131,7 +131,7 @@ Partial Friend Class CalculatorForm
     ''' <summary>
     ''' This stays 0 until assigned, so code that reads it before a base is chosen sees 0.
     ''' </summary>
-    Dim NumberBase As Double        '进制
+    Dim _decimalValue As Double        '当前数字的十进制值
     ''' <summary>
     ''' Like Textcl, this is a Byte, so values must stay within 0 to 255.
     ''' </summary>
@@ -143,7 +143,7 @@ Partial Friend Class CalculatorForm
     Dim History(9) As String    '历史数值
     Dim HasHistory As Boolean    '历史显示
     Dim shuanshi As Boolean '真分数或假分数
-    Dim _functionName As String    '分数符号
+    Dim _operandSymbol As String    '算式中代替运算数的符号
     Dim dengyu As Boolean  '等于符号
     Dim _exponentText As String
     ''' <summary>
