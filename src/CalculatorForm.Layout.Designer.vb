@@ -54,11 +54,11 @@ Partial Friend Class CalculatorForm
 		Me.FExit = New System.Windows.Forms.ToolStripMenuItem
 		Me.edit = New System.Windows.Forms.ToolStripMenuItem
 		Me.Copys = New System.Windows.Forms.ToolStripMenuItem
-		Me.CopyAll = New System.Windows.Forms.ToolStripMenuItem
+		Me.Copyj = New System.Windows.Forms.ToolStripMenuItem
 		Me.Pastes = New System.Windows.Forms.ToolStripMenuItem
 		Me.Pastej = New System.Windows.Forms.ToolStripMenuItem
 		Me.Views = New System.Windows.Forms.ToolStripMenuItem
-		Me.ViewAll = New System.Windows.Forms.ToolStripMenuItem
+		Me.Viewj = New System.Windows.Forms.ToolStripMenuItem
 		Me.Delxx = New System.Windows.Forms.ToolStripMenuItem
 		Me.Tools = New System.Windows.Forms.ToolStripMenuItem
 		Me.UnitConversionMenu = New System.Windows.Forms.ToolStripMenuItem
@@ -850,7 +850,7 @@ Partial Friend Class CalculatorForm
 		'
 		'edit
 		'
-		Me.edit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Copys, Me.CopyAll, Me.Pastes, Me.Pastej, Me.Views, Me.ViewAll, Me.Delxx})
+		Me.edit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Copys, Me.Copyj, Me.Pastes, Me.Pastej, Me.Views, Me.Viewj, Me.Delxx})
 		Me.edit.Name = "edit"
 		Me.edit.Size = New System.Drawing.Size(57, 20)
 		Me.edit.Text = "编辑(&E)"
@@ -863,13 +863,13 @@ Partial Friend Class CalculatorForm
 		Me.Copys.Size = New System.Drawing.Size(218, 22)
 		Me.Copys.Text = "复制算式(&C)"
 		'
-		'CopyAll
+		'Copyj
 		'
-		Me.CopyAll.Image = Global.奇幻计算器.My.Resources.Resources.copy
-		Me.CopyAll.Name = "Copyj"
-		Me.CopyAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.J), System.Windows.Forms.Keys)
-		Me.CopyAll.Size = New System.Drawing.Size(218, 22)
-		Me.CopyAll.Text = "复制结果(&J)"
+		Me.Copyj.Image = Global.奇幻计算器.My.Resources.Resources.copy
+		Me.Copyj.Name = "Copyj"
+		Me.Copyj.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.J), System.Windows.Forms.Keys)
+		Me.Copyj.Size = New System.Drawing.Size(218, 22)
+		Me.Copyj.Text = "复制结果(&J)"
 		'
 		'Pastes
 		'
@@ -894,12 +894,12 @@ Partial Friend Class CalculatorForm
 		Me.Views.Size = New System.Drawing.Size(218, 22)
 		Me.Views.Text = "查看算式存储器(&S)"
 		'
-		'ViewAll
+		'Viewj
 		'
-		Me.ViewAll.Name = "Viewj"
-		Me.ViewAll.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
-		Me.ViewAll.Size = New System.Drawing.Size(218, 22)
-		Me.ViewAll.Text = "查看结果存储器(&W)"
+		Me.Viewj.Name = "Viewj"
+		Me.Viewj.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
+		Me.Viewj.Size = New System.Drawing.Size(218, 22)
+		Me.Viewj.Text = "查看结果存储器(&W)"
 		'
 		'Delxx
 		'

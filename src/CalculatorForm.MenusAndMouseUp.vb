@@ -101,7 +101,7 @@ Partial Class CalculatorForm
         My.Computer.Clipboard.SetText(Text1.Text)
     End Sub
 
-    Private Sub Copyj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyAll.Click
+    Private Sub Copyj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Copyj.Click
         My.Computer.Clipboard.Clear()
         My.Computer.Clipboard.SetText(Text2.Text)
     End Sub
@@ -124,7 +124,7 @@ Partial Class CalculatorForm
                  "(5)" & History(4) & vbLf & "(6)" & History(5) & vbLf & "(7)" & History(6) & vbLf & "(8)" & History(7) & vbLf & "(9)" & History(8) & vbLf & "(10)" & History(9), MsgBoxStyle.Information)
     End Sub
 
-    Private Sub Viewj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewAll.Click
+    Private Sub Viewj_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Viewj.Click
         MsgBox("A=" & _memoryA & "    B=" & _memoryB & "    " & vbLf & vbLf & "C=" & _memoryC & "    D=" & _memoryD & "    " & vbLf & vbLf & "E=" & _memoryE & "    F=" & _memoryF & "    " & vbLf & vbLf & "Ans=" & Answer, MsgBoxStyle.Information)
     End Sub
 

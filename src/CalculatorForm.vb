@@ -78,11 +78,11 @@ Partial Friend Class CalculatorForm
     Friend WithEvents edit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Copys As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CopyAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Copyj As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Pastes As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Pastej As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Views As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ViewAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Viewj As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Tools As System.Windows.Forms.ToolStripMenuItem

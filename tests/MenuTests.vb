@@ -11,7 +11,7 @@ Public Class MenuTests
         Form.Text1.Text = ""
         Form.Pastes.PerformClick()
         Assert.Equal("12+3", Form.Text1.Text)
-        Form.CopyAll.PerformClick()
+        Form.Copyj.PerformClick()
         Form.Text2.Text = "0"
         Form.Pastej.PerformClick()
         Assert.Equal("15", Form.Text2.Text)
@@ -22,7 +22,7 @@ Public Class MenuTests
         Assert.StartsWith("(1)12+3" & vbLf & "(2)" & vbLf, MessageOf(Sub() Form.Views.PerformClick()))
         Form.Check1.Checked = True
         Press(Form.MemoryBButton)
-        Assert.Contains("B=7 ", MessageOf(Sub() Form.ViewAll.PerformClick()))
+        Assert.Contains("B=7 ", MessageOf(Sub() Form.Viewj.PerformClick()))
         Form.Delxx.PerformClick()
         Assert.Equal("", Form.Text9.Text)
     End Sub
