@@ -342,7 +342,7 @@ err:
         bian = True
     End Sub
 
-    Private Sub CBYeah_TextChanged(sender As System.Object, e As System.EventArgs) Handles YearComboBox.TextChanged
+    Private Sub CBYear_TextChanged(sender As System.Object, e As System.EventArgs) Handles YearComboBox.TextChanged
         bian = True
     End Sub
 
