@@ -42,7 +42,7 @@ Public MustInherit Class FormTest
     ''' <summary>
     ''' Runs action; when it opens a modal window (a dialog or a message box), answer is handed that
     ''' window inside its modal loop and should close it. Returns whether the answer closed it; a
-    ''' window it left open is closed, so that a broken job fails its test instead of hanging it.
+    ''' window it left open is closed, so that a broken feature fails its test instead of hanging it.
     ''' </summary>
     Protected Shared Function WhileModal(action As Action, answer As Action(Of Form)) As Boolean
         Dim closed, answered As Boolean
